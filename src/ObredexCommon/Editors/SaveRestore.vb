@@ -1,0 +1,45 @@
+Imports DevExpress.XtraGrid.Views.Grid
+
+Namespace Obredex.Editors
+    ''' <summary>
+    ''' Keeps each user's grid layouts: one file per form and view under
+    ''' &lt;layoutPath&gt;\&lt;userCode&gt;\&lt;formName&gt;.&lt;viewName&gt;.xml.
+    ''' </summary>
+    Public Class SaveRestore
+        Private ReadOnly _layoutPath As String
+        Private ReadOnly _kulKod As String
+
+        Public Sub New(layoutPath As String, userCode As String)
+            _layoutPath = layoutPath
+            _kulKod = userCode
+        End Sub
+
+        ''' <summary>
+        ''' Restores the saved layout of the view now, and saves it when the view's form closes.
+        ''' </summary>
+        Public Sub EventObject(view As GridView, formName As String)
+            Dim dosya As String = IO.Path.Combine(_layoutPath, _kulKod, formName & "." & view.Name & ".xml")
+            If IO.File.Exists(dosya) Then view.RestoreLayoutFromXml(dosya)
+
+            Dim kaydet As FormClosedEventHandler =
+                Sub(s, e)
+                    IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(dosya))
+                    view.SaveLayoutToXml(dosya)
+                End Sub
+
+            Dim frm As Form = view.GridControl.FindForm()
+            If frm IsNot Nothing Then
+                AddHandler frm.FormClosed, kaydet
+            Else
+                ' The grid is not on a form yet: hook the form once the grid's handle exists.
+                Dim baglandi As Boolean = False
+                AddHandler view.GridControl.HandleCreated,
+                    Sub(s, e)
+                        If baglandi Then Exit Sub
+                        baglandi = True
+                        AddHandler view.GridControl.FindForm().FormClosed, kaydet
+                    End Sub
+            End If
+        End Sub
+    End Class
+End Namespace
