@@ -154,7 +154,7 @@ Partial Public Class FrmListFatura
             End Select
             GridViewFaturaListesi.Focus()
             Dim edmFatura As New SFatura
-            GridControl1silme.DataSource = edmFatura.DoldurFaturaModel(UserFiltre1.txtBasTar.EditValue, UserFiltre1.txtBitTar.EditValue, Yon, UserFiltre1.txtEvrakNo.Text.Trim, UserFiltre1.txtTc.Text.Trim, "UserFiltre1.txtAlici.Text.Trim", "", "Y", INVOICE_CONTENT_TYPE.XML, DurumKodu)
+            GridControl1silme.DataSource = edmFatura.DoldurFaturaModel(UserFiltre1.txtBasTar.EditValue, UserFiltre1.txtBitTar.EditValue, Yon, UserFiltre1.txtEvrakNo.Text.Trim, UserFiltre1.txtTc.Text.Trim, UserFiltre1.txtUnvan.Text.Trim, "", "Y", INVOICE_CONTENT_TYPE.XML, DurumKodu)
         Catch ex As Exception
             Msg.Hata(ex)
         End Try

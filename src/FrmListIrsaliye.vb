@@ -78,7 +78,7 @@ Public Class FrmListIrsaliye
                     UserFiltre1.radioDurum.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(3, "Kısmi"))
                     UserFiltre1.radioDurum.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(4, "Hatalı"))
                     UserFiltre1.radioDurum.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(7, "Tümü"))
-                    UserFiltre1.radioDurum.SelectedIndex = 7 'tümü
+                    UserFiltre1.radioDurum.SelectedIndex = 5 'tümü
                 Else
                     UserFiltre1.radioDurum.Properties.Items.Clear()
                     UserFiltre1.radioDurum.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(0, "Taslak"))
@@ -89,7 +89,7 @@ Public Class FrmListIrsaliye
                     UserFiltre1.radioDurum.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(4, "Kısmi"))
                     UserFiltre1.radioDurum.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(5, "Hatalı"))
                     UserFiltre1.radioDurum.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(8, "Tümü"))
-                    UserFiltre1.radioDurum.SelectedIndex = 8 'tümü
+                    UserFiltre1.radioDurum.SelectedIndex = 7 'tümü
                 End If
             ElseIf ObredexCommon.Islemler.EntegratorType = ObredexCommon.Obredex.Enums.EnumsEntegrator.Uyumsoft Then
                 If Yon = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Gelen Then
@@ -101,7 +101,7 @@ Public Class FrmListIrsaliye
                     UserFiltre1.radioDurum.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(1010, "Kısmi Onaylandı"))
                     UserFiltre1.radioDurum.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(1100, "Onay Bekliyor"))
                     UserFiltre1.radioDurum.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(9999, "Tümü"))
-                    UserFiltre1.radioDurum.SelectedIndex = 9999 'tümü
+                    UserFiltre1.radioDurum.EditValue = 9999 'tümü
                 Else
                     UserFiltre1.radioDurum.Properties.Items.Clear()
                     UserFiltre1.radioDurum.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(100, "Kuyrukta"))
@@ -112,7 +112,7 @@ Public Class FrmListIrsaliye
                     UserFiltre1.radioDurum.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(1100, "Onay Bekliyor"))
                     UserFiltre1.radioDurum.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(2000, "Hata"))
                     UserFiltre1.radioDurum.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(9999, "Tümü"))
-                    UserFiltre1.radioDurum.SelectedIndex = 9999 'tümü
+                    UserFiltre1.radioDurum.EditValue = 9999 'tümü
                 End If
             End If
         Catch ex As Exception
@@ -160,8 +160,8 @@ Public Class FrmListIrsaliye
         Try
 
             ' The EDM status comes from the radio position, not the item value. The item order
-            ' built in Load must stay aligned with these Case numbers. Positions with no Case,
-            ' including the "Tümü" slot and -1, leave DurumKodu empty.
+            ' built in Load must stay aligned with these Case numbers. The "Tümü" slot and
+            ' positions with no Case (-1) leave DurumKodu empty.
             Dim DurumIndex As Integer = UserFiltre1.radioDurum.SelectedIndex
             Dim DurumKodu As String = ""
             If Yon = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Gelen Then
@@ -206,7 +206,7 @@ Public Class FrmListIrsaliye
             ' EDM results go to GridControl2. Export, archive and transfer read GridViewIrsList
             ' instead.
             GridControl2.DataSource = Doldur.DoldurIrsaliyeModel(UserFiltre1.txtBasTar.EditValue, UserFiltre1.txtBitTar.EditValue, Yon,
-                                                            UserFiltre1.txtEvrakNo.Text.Trim, UserFiltre1.txtTc.Text.Trim, "UserFiltre1.txtAlici.Text.Trim", "", "Y", ObredexEntegratorEDM.SIrsaliyeEDM.DESPATCH_CONTENT_TYPE.Updateable, DurumKodu)
+                                                            UserFiltre1.txtEvrakNo.Text.Trim, UserFiltre1.txtTc.Text.Trim, UserFiltre1.txtUnvan.Text.Trim, "", "Y", ObredexEntegratorEDM.SIrsaliyeEDM.DESPATCH_CONTENT_TYPE.Updateable, DurumKodu)
 
         Catch ex As Exception
             Msg.Hata(ex)

@@ -119,7 +119,7 @@ Partial Class FrmListKullanici
         'GridColumn5
         '
         Me.GridColumn5.Caption = "E-İrsaliye Kayıt Tarihi"
-        Me.GridColumn5.FieldName = "KULEIRSKAYITTAR "
+        Me.GridColumn5.FieldName = "KULEIRSKAYITTAR"
         Me.GridColumn5.Name = "GridColumn5"
         Me.GridColumn5.Visible = True
         Me.GridColumn5.VisibleIndex = 4
@@ -127,7 +127,7 @@ Partial Class FrmListKullanici
         'GridColumn6
         '
         Me.GridColumn6.Caption = "Kayıt Birimi"
-        Me.GridColumn6.FieldName = "KULKYTBIRIM "
+        Me.GridColumn6.FieldName = "KULKYTBIRIM"
         Me.GridColumn6.Name = "GridColumn6"
         Me.GridColumn6.Visible = True
         Me.GridColumn6.VisibleIndex = 5
@@ -135,7 +135,7 @@ Partial Class FrmListKullanici
         'GridColumn7
         '
         Me.GridColumn7.Caption = "Hesap Etiketi Oluşturma Tarihi"
-        Me.GridColumn7.FieldName = "KULETIKETOLUSTURMATAR "
+        Me.GridColumn7.FieldName = "KULETIKETOLUSTURMATAR"
         Me.GridColumn7.Name = "GridColumn7"
         Me.GridColumn7.Visible = True
         Me.GridColumn7.VisibleIndex = 6
@@ -143,7 +143,7 @@ Partial Class FrmListKullanici
         'GridColumn8
         '
         Me.GridColumn8.Caption = "Hesap Etiketi İptal Tarihi"
-        Me.GridColumn8.FieldName = "KULETIKETIPTALTAR "
+        Me.GridColumn8.FieldName = "KULETIKETIPTALTAR"
         Me.GridColumn8.Name = "GridColumn8"
         Me.GridColumn8.Visible = True
         Me.GridColumn8.VisibleIndex = 7

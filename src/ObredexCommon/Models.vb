@@ -25,6 +25,7 @@ Namespace Obredex.Data.Eta.Models.ModelFaturaGrup
     End Class
 
     Public Class FATHAR
+        Public Property FATHARFISREFNO As Integer
         Public Property FATHARSTKKOD As String = ""
         Public Property FATHARSTKCINS As String = ""
         Public Property FATHARMIKTAR As Decimal
@@ -60,6 +61,7 @@ Namespace Obredex.Data.Eta.Models.ModelIrsaliyeGrup
     End Class
 
     Public Class IRSHAR
+        Public Property IRSHARFISREFNO As Integer
         Public Property IRSHARSTKKOD As String = ""
         Public Property IRSHARSTKCINS As String = ""
         Public Property IRSHARMIKTAR As Decimal

@@ -25,6 +25,7 @@ Partial Class FrmFatFisTipList
         Me.GridViewFisTip = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.colFATFTKOD = New DevExpress.XtraGrid.Columns.GridColumn()
         Me.colFATFTACIKLAMA = New DevExpress.XtraGrid.Columns.GridColumn()
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'BarManager1
@@ -94,6 +95,7 @@ Partial Class FrmFatFisTipList
         Me.Name = "FrmFatFisTipList"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Fatura Fiş Tipleri"
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub

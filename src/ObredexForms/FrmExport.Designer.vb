@@ -30,7 +30,7 @@ Partial Class FrmExport
         '
         Me.lblDosya.Location = New System.Drawing.Point(12, 15)
         Me.lblDosya.Name = "lblDosya"
-        Me.lblDosya.Size = New System.Drawing.Size(40, 13)
+        Me.lblDosya.Size = New System.Drawing.Size(40, 20)
         Me.lblDosya.TabIndex = 0
         Me.lblDosya.Text = "Dosya"
         '

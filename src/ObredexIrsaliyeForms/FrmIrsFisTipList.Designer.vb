@@ -25,6 +25,7 @@ Partial Class FrmIrsFisTipList
         Me.GridViewFisTip = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.colIRSFTKOD = New DevExpress.XtraGrid.Columns.GridColumn()
         Me.colIRSFTACIKLAMA = New DevExpress.XtraGrid.Columns.GridColumn()
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'BarManager1
@@ -94,6 +95,7 @@ Partial Class FrmIrsFisTipList
         Me.Name = "FrmIrsFisTipList"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "İrsaliye Fiş Tipleri"
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub

@@ -63,7 +63,7 @@ Public Class FrmIrsFisTipList
         Sec()
     End Sub
 
-    Private Sub GridViewFisTip_DoubleClick(sender As Object, e As EventArgs) Handles GridViewFisTip.DoubleClick
+    Private Sub GridControl1_DoubleClick(sender As Object, e As EventArgs) Handles GridControl1.DoubleClick
         Sec()
     End Sub
 #End Region

@@ -23,7 +23,7 @@ Public Class userObredexPreview
             Using p As Process = Process.Start(bilgi)
                 Dim hata As String = p.StandardError.ReadToEnd()
                 p.WaitForExit()
-                If p.ExitCode <> 0 Then Throw New Exception("pdftoppm: " & hata)
+                If p.ExitCode <> 0 Then Throw New Exception("pdftoppm: " & hata.Trim())
             End Using
             ' pdftoppm pads the page numbers, so the names sort in page order.
             For Each dosya As String In IO.Directory.GetFiles(klasor, "sayfa*.png").OrderBy(Function(f) f)

@@ -31,6 +31,7 @@ Partial Class FrmListStk
         Me.colSTKCINSI = New DevExpress.XtraGrid.Columns.GridColumn()
         Me.colSTKBIRIM = New DevExpress.XtraGrid.Columns.GridColumn()
         Me.PanelControl1.SuspendLayout()
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'BarManager1
@@ -140,6 +141,7 @@ Partial Class FrmListStk
         Me.Text = "Stok Listesi"
         Me.PanelControl1.ResumeLayout(False)
         Me.PanelControl1.PerformLayout()
+        CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

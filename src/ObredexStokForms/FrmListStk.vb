@@ -83,7 +83,7 @@ Public Class FrmListStk
         Sec()
     End Sub
 
-    Private Sub GridViewStk_DoubleClick(sender As Object, e As EventArgs) Handles GridViewStk.DoubleClick
+    Private Sub GridControl1_DoubleClick(sender As Object, e As EventArgs) Handles GridControl1.DoubleClick
         Sec()
     End Sub
 #End Region

@@ -1,0 +1,97 @@
+Imports System.Data.SqlClient
+Imports ObredexCommon
+Imports ObredexCommon.Obredex.Data.Eta.Models.ModelIrsaliyeGrup
+
+''' <summary>
+''' GİB'den gelen irsaliyenin ERP'ye aktarım formu: GibToObredex belgeyi gösterir, Kaydet IRSFIS ve
+''' IRSHAR'a tek işlemde yazar ve OK ile kapanır; Vazgeç hiçbir şey yazmadan kapanır.
+''' </summary>
+Public Class FrmIrsaliye
+
+    Dim Fis As New IRSFIS
+    Dim Msg As New ObredexCommon.Obredex.Editors.Messages(Islemler.ApplicationName)
+
+    ''' <summary>Yazılan fiş ve satır kolonları; değerler modelin aynı adlı özelliklerinden gelir.</summary>
+    ReadOnly FisKolonlar() As String = {"IRSFISTIPI", "IRSFISTAR", "IRSFISCARKOD", "IRSFISVERHESNO", "IRSFISCARUNVAN", "IRSFISEVRAKNO1",
+        "IRSFISMALTOP", "IRSFISKDVTUTARI", "IRSFISGENTOPLAM", "IRSFISONAYKOD", "IRSFISONAYNOT",
+        "IRSFISACIKLAMA1", "IRSFISADRES1", "IRSFISADRES2", "IRSFISADRES3"}
+    ReadOnly HarKolonlar() As String = {"IRSHARFISREFNO", "IRSHARSTKKOD", "IRSHARSTKCINS", "IRSHARMIKTAR", "IRSHARBIRIM", "IRSHARFIYAT", "IRSHARKDVORAN", "IRSHARTUTAR"}
+
+#Region "AKTARIM"
+    ''' <summary>Belgeyi (stok kodları eşleştirilmiş) seçilen fiş tipiyle forma doldurur.</summary>
+    Public Sub GibToObredex(ByVal FisTipNo As Integer, ByVal _Fis As IRSFIS)
+        Fis = _Fis
+        Fis.IRSFISTIPI = FisTipNo
+        lblFisTip.Text = "Fiş Tipi : " & FisTipNo
+        dtTarih.EditValue = Fis.IRSFISTAR
+        txtEvrakNo.Text = Fis.IRSFISEVRAKNO1
+        txtVkn.Text = Fis.IRSFISVERHESNO
+        txtUnvan.Text = Fis.IRSFISCARUNVAN
+        txtAdres1.Text = Fis.IRSFISADRES1
+        txtAdres2.Text = Fis.IRSFISADRES2
+        txtAdres3.Text = Fis.IRSFISADRES3
+        txtEttn.Text = Fis.IRSFISACIKLAMA1
+        lblToplam.Text = String.Format("Mal Toplamı : {0:N2}     KDV : {1:N2}     Genel Toplam : {2:N2}", Fis.IRSFISMALTOP, Fis.IRSFISKDVTUTARI, Fis.IRSFISGENTOPLAM)
+        GridControl1.DataSource = Fis.IRSHAREKET
+    End Sub
+
+    ''' <summary>Kolon listesinden parametreli INSERT kurar ve çalıştırır.</summary>
+    Sub Ekle(Com As SqlCommand, Tablo As String, Nesne As Object, Kolonlar() As String)
+        Com.CommandText = "INSERT INTO " & Tablo & " (" & String.Join(",", Kolonlar) & ") VALUES (@" & String.Join(",@", Kolonlar) & ")"
+        Com.Parameters.Clear()
+        For Each Kolon As String In Kolonlar
+            Com.Parameters.AddWithValue("@" & Kolon, CallByName(Nesne, Kolon, CallType.Get))
+        Next
+        Com.ExecuteNonQuery()
+    End Sub
+#End Region
+
+#Region "BUTONLAR"
+    ''' <summary>Başlık kutularını fişe alır; fişi, yeni REFNO'yu ve satırları tek işlemde yazar.</summary>
+    Private Sub btnKaydet_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKaydet.ItemClick
+        Try
+            Fis.IRSFISTAR = CDate(dtTarih.EditValue)
+            Fis.IRSFISEVRAKNO1 = txtEvrakNo.Text.Trim
+            Fis.IRSFISVERHESNO = txtVkn.Text.Trim
+            Fis.IRSFISCARUNVAN = txtUnvan.Text.Trim
+            Fis.IRSFISADRES1 = txtAdres1.Text.Trim
+            Fis.IRSFISADRES2 = txtAdres2.Text.Trim
+            Fis.IRSFISADRES3 = txtAdres3.Text.Trim
+            Fis.IRSFISACIKLAMA1 = txtEttn.Text.Trim
+
+            ' İşlem T-SQL ile açılır: fiş ve satırları ya hep birlikte yazılır ya hiç.
+            Using Baglan As New SqlConnection(Islemler.Command.Connection.ConnectionString)
+                Baglan.Open()
+                Dim Com As New SqlCommand("BEGIN TRANSACTION", Baglan)
+                Com.ExecuteNonQuery()
+                Try
+                    Ekle(Com, "IRSFIS", Fis, FisKolonlar)
+                    Com.CommandText = "SELECT @@IDENTITY"
+                    Com.Parameters.Clear()
+                    Fis.IRSFISREFNO = CInt(Com.ExecuteScalar)
+                    For Each Har As IRSHAR In Fis.IRSHAREKET
+                        Har.IRSHARFISREFNO = Fis.IRSFISREFNO
+                        Ekle(Com, "IRSHAR", Har, HarKolonlar)
+                    Next
+                    Com.CommandText = "COMMIT TRANSACTION"
+                    Com.Parameters.Clear()
+                    Com.ExecuteNonQuery()
+                Catch
+                    Com.CommandText = "ROLLBACK TRANSACTION"
+                    Com.Parameters.Clear()
+                    Com.ExecuteNonQuery()
+                    Throw
+                End Try
+            End Using
+            DialogResult = DialogResult.OK
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
+    Private Sub btnVazgec_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnVazgec.ItemClick
+        DialogResult = DialogResult.Cancel
+    End Sub
+#End Region
+
+End Class
