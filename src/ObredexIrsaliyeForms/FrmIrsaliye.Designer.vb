@@ -154,7 +154,7 @@ Partial Class FrmIrsaliye
         '
         Me.txtAdres1.Location = New System.Drawing.Point(520, 12)
         Me.txtAdres1.Name = "txtAdres1"
-        Me.txtAdres1.Size = New System.Drawing.Size(400, 20)
+        Me.txtAdres1.Size = New System.Drawing.Size(370, 20)
         Me.LabelControl6.Location = New System.Drawing.Point(440, 41)
         Me.LabelControl6.Text = "Adres 2"
         '
@@ -162,7 +162,7 @@ Partial Class FrmIrsaliye
         '
         Me.txtAdres2.Location = New System.Drawing.Point(520, 38)
         Me.txtAdres2.Name = "txtAdres2"
-        Me.txtAdres2.Size = New System.Drawing.Size(400, 20)
+        Me.txtAdres2.Size = New System.Drawing.Size(370, 20)
         Me.LabelControl7.Location = New System.Drawing.Point(440, 67)
         Me.LabelControl7.Text = "Adres 3"
         '
@@ -170,7 +170,7 @@ Partial Class FrmIrsaliye
         '
         Me.txtAdres3.Location = New System.Drawing.Point(520, 64)
         Me.txtAdres3.Name = "txtAdres3"
-        Me.txtAdres3.Size = New System.Drawing.Size(400, 20)
+        Me.txtAdres3.Size = New System.Drawing.Size(370, 20)
         Me.LabelControl8.Location = New System.Drawing.Point(440, 93)
         Me.LabelControl8.Text = "ETTN"
         '
@@ -178,7 +178,7 @@ Partial Class FrmIrsaliye
         '
         Me.txtEttn.Location = New System.Drawing.Point(520, 90)
         Me.txtEttn.Name = "txtEttn"
-        Me.txtEttn.Size = New System.Drawing.Size(400, 20)
+        Me.txtEttn.Size = New System.Drawing.Size(370, 20)
         '
         'GridControl1
         '

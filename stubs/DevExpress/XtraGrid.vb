@@ -61,7 +61,6 @@ Namespace DevExpress.XtraGrid
             Tablo.Sahibi = Me
             Tablo.AllowUserToAddRows = False
             Tablo.AllowUserToDeleteRows = False
-            Tablo.AllowUserToOrderColumns = True
             Tablo.SelectionMode = DataGridViewSelectionMode.FullRowSelect
             Tablo.BackgroundColor = SystemColors.Window
             Controls.Add(Tablo)
@@ -129,7 +128,7 @@ Namespace DevExpress.XtraGrid
     ''' <summary>
     ''' The DataGridView inside a GridControl. Enter in a cell (editing or not) goes to the view.
     ''' </summary>
-    Public Class GridTablo
+    Friend Class GridTablo
         Inherits DataGridView
         Friend Sahibi As GridControl
         Private _surukle As DataGridViewColumn
@@ -142,22 +141,21 @@ Namespace DevExpress.XtraGrid
             Return MyBase.ProcessCmdKey(msg, keyData)
         End Function
 
-        ' Dropping a dragged column header on another moves the column there (AllowUserToOrderColumns).
+        ' Dropping a dragged column header on another moves the column there.
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
             Dim h = HitTest(e.X, e.Y)
-            Console.WriteLine("DBG down " & h.Type.ToString & " " & h.ColumnIndex)
             _surukle = If(e.Button = MouseButtons.Left AndAlso h.Type = DataGridViewHitTestType.ColumnHeader, Columns(h.ColumnIndex), Nothing)
             MyBase.OnMouseDown(e)
         End Sub
 
         Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
             Dim h = HitTest(e.X, e.Y)
-            Console.WriteLine("DBG up " & h.Type.ToString & " " & h.ColumnIndex & " " & (_surukle IsNot Nothing))
-            If _surukle IsNot Nothing AndAlso h.Type = DataGridViewHitTestType.ColumnHeader AndAlso h.ColumnIndex <> _surukle.Index Then
-                _surukle.DisplayIndex = Columns(h.ColumnIndex).DisplayIndex
-            End If
+            Dim kolon = _surukle
             _surukle = Nothing
             MyBase.OnMouseUp(e)
+            If kolon IsNot Nothing AndAlso h.Type = DataGridViewHitTestType.ColumnHeader AndAlso h.ColumnIndex <> kolon.Index Then
+                DirectCast(Sahibi.MainView, GridView).KolonTasi(DirectCast(kolon.Tag, GridColumn), DirectCast(Columns(h.ColumnIndex).Tag, GridColumn))
+            End If
         End Sub
     End Class
 #End Region
@@ -172,7 +170,6 @@ Namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
 
     Public Class GridHitInfo
         Public Property HitTest As GridHitTest
-        Public Property RowHandle As Integer
     End Class
 End Namespace
 
@@ -268,7 +265,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Inherits BaseView
         Implements ISupportInitialize
 
-        Public Const InvalidRowHandle As Integer = Integer.MinValue
+        Private Const InvalidRowHandle As Integer = Integer.MinValue
 
         Private _grid As GridControl
         Private _satirlar As New List(Of Object)
@@ -324,8 +321,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 AddHandler t.CellPainting, AddressOf Tablo_CellPainting
                 AddHandler t.MouseUp, AddressOf Tablo_MouseUp
                 AddHandler t.EditingControlShowing, AddressOf Tablo_EditingControlShowing
-                AddHandler t.ColumnDisplayIndexChanged, AddressOf Tablo_KolonDuzeni
-                AddHandler t.ColumnWidthChanged, AddressOf Tablo_KolonDuzeni
+                AddHandler t.ColumnWidthChanged, AddressOf Tablo_ColumnWidthChanged
             Else
                 RemoveHandler t.CellValueChanged, AddressOf Tablo_CellValueChanged
                 RemoveHandler t.CellEndEdit, AddressOf Tablo_CellEndEdit
@@ -335,8 +331,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 RemoveHandler t.CellPainting, AddressOf Tablo_CellPainting
                 RemoveHandler t.MouseUp, AddressOf Tablo_MouseUp
                 RemoveHandler t.EditingControlShowing, AddressOf Tablo_EditingControlShowing
-                RemoveHandler t.ColumnDisplayIndexChanged, AddressOf Tablo_KolonDuzeni
-                RemoveHandler t.ColumnWidthChanged, AddressOf Tablo_KolonDuzeni
+                RemoveHandler t.ColumnWidthChanged, AddressOf Tablo_ColumnWidthChanged
             End If
         End Sub
 
@@ -346,6 +341,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ''' </summary>
         Friend Sub KaynakYukle(kaynak As Object)
             _satirlar = New List(Of Object)
+            _odak = 0
             _alanlar = New List(Of String)
             _tablo = Nothing
             _tur = Nothing
@@ -469,7 +465,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Finally
                 _kuruluyor = False
             End Try
-            FocusedRowHandle = If(_satirlar.Count > 0, 0, InvalidRowHandle)
+            FocusedRowHandle = If(_odak >= 0 AndAlso _odak < _satirlar.Count, _odak, If(_satirlar.Count > 0, 0, InvalidRowHandle))
         End Sub
 
         Private Function KolonDuzenlenir(k As GridColumn) As Boolean
@@ -693,12 +689,23 @@ Namespace DevExpress.XtraGrid.Views.Grid
 #End Region
 
 #Region "Tablo olayları"
-        ' The user dragged a header or resized a column: the columns take the new order and widths.
-        Private Sub Tablo_KolonDuzeni(sender As Object, e As DataGridViewColumnEventArgs)
-            If _kuruluyor Then Exit Sub
-            For Each dk As DataGridViewColumn In _grid.Tablo.Columns
-                DirectCast(dk.Tag, GridColumn).DuzenAl(dk.DisplayIndex, dk.Width)
+        ' A column resized in the grid keeps its new width.
+        Private Sub Tablo_ColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs)
+            If Not _kuruluyor Then DirectCast(e.Column.Tag, GridColumn).GenislikAl(e.Column.Width)
+        End Sub
+
+        ''' <summary>
+        ''' A header dragged onto another: the column takes that place and the visible columns are renumbered.
+        ''' </summary>
+        Friend Sub KolonTasi(kolon As GridColumn, hedef As GridColumn)
+            Dim liste = VisibleColumns
+            Dim yer = liste.IndexOf(hedef)
+            liste.Remove(kolon)
+            liste.Insert(yer, kolon)
+            For i = 0 To liste.Count - 1
+                liste(i).SiraAl(i)
             Next
+            Kur()
         End Sub
 
         Private Sub Tablo_CurrentCellChanged(sender As Object, e As EventArgs)
@@ -792,10 +799,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If e.Button <> MouseButtons.Right Then Exit Sub
             Dim t = _grid.Tablo
             Dim h = t.HitTest(e.X, e.Y)
-            Dim bilgi As New GridHitInfo With {.HitTest = GridHitTest.None, .RowHandle = InvalidRowHandle}
+            Dim bilgi As New GridHitInfo With {.HitTest = GridHitTest.None}
             If h.Type = DataGridViewHitTestType.Cell Then
                 bilgi.HitTest = GridHitTest.RowCell
-                bilgi.RowHandle = h.RowIndex
                 If Not t.Rows(h.RowIndex).Selected Then FocusedRowHandle = h.RowIndex
             End If
             RaiseEvent PopupMenuShowing(Me, New PopupMenuShowingEventArgs(bilgi, _grid.PointToClient(t.PointToScreen(e.Location))))
@@ -910,10 +916,9 @@ Namespace DevExpress.XtraGrid.Columns
             End Set
         End Property
 
-        ' Order and width the user gave in the grid; the grid is not rebuilt.
-        Friend Sub DuzenAl(sira As Integer, genislik As Integer)
+        ' Order and width given by the grid itself; the grid is not rebuilt.
+        Friend Sub SiraAl(sira As Integer)
             _sira = sira
-            _genislik = genislik
         End Sub
 
         Friend Sub GenislikAl(genislik As Integer)
@@ -958,7 +963,7 @@ Namespace DevExpress.XtraGrid.Columns
             Clear()
             For i = 0 To alanlar.Count - 1
                 Dim k As New GridColumn With {.Otomatik = True, .Name = "col" & alanlar(i), .FieldName = alanlar(i)}
-                k.DuzenAl(i, 75)
+                k.SiraAl(i)
                 k.View = _view
                 Items.Add(k)
             Next

@@ -50,6 +50,16 @@ Namespace My.Resources
         '''<summary>
         '''  System.Drawing.Bitmap türünde yerelleştirilmiş bir kaynak döndürür.
         '''</summary>
+        Friend ReadOnly Property fatura16() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("fatura16", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  System.Drawing.Bitmap türünde yerelleştirilmiş bir kaynak döndürür.
+        '''</summary>
         Friend ReadOnly Property adateoccurring_16x16() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("adateoccurring_16x16", resourceCulture)
