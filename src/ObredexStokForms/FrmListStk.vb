@@ -33,7 +33,7 @@ Public Class FrmListStk
         Try
             Using Baglan As New SqlConnection(Islemler.Command.Connection.ConnectionString)
                 Dim Com As New SqlCommand("SELECT STKKOD,STKCINSI,STKBIRIM FROM STKKART WHERE UPPER(STKKOD) + UPPER(STKCINSI) LIKE '%' + @Ara + '%' ORDER BY STKKOD", Baglan)
-                Com.Parameters.AddWithValue("@Ara", Replace(txtAra.Text.ToUpper.Trim, "*", "%"))
+                Com.Parameters.AddWithValue("@Ara", txtAra.Text.ToUpper.Trim.Replace("*", "%"))
                 Dim Dt As New DataTable
                 Dim Da As New SqlDataAdapter(Com)
                 Da.Fill(Dt)

@@ -48,7 +48,6 @@ Namespace DevExpress.Utils
     Public Class AppearanceOptions
         Public Property UseFont As Boolean
         Public Property UseForeColor As Boolean
-        Public Property UseBackColor As Boolean
         Public Property UseTextOptions As Boolean
     End Class
 
@@ -60,7 +59,6 @@ Namespace DevExpress.Utils
     Public Class AppearanceObject
         Public Property Font As Font
         Public Property ForeColor As Color
-        Public Property BackColor As Color
         Public ReadOnly Property Options As New AppearanceOptions
         Public ReadOnly Property TextOptions As New TextOptions
     End Class

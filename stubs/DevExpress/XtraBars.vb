@@ -92,7 +92,7 @@ Namespace DevExpress.XtraBars
             End Get
             Set(value As String)
                 _caption = value
-                For Each t In Gorunumler
+                For Each t In Gorunumler.OfType(Of ToolStripMenuItem)()
                     t.Text = value
                 Next
             End Set
@@ -222,8 +222,6 @@ Namespace DevExpress.XtraBars
         Public ReadOnly Property Items As New List(Of BarItem)
         Public ReadOnly Property DockControls As New List(Of BarDockControl)
 
-        Public Sub New()
-        End Sub
         Public Sub New(container As IContainer)
             container?.Add(Me)
         End Sub
@@ -257,7 +255,12 @@ Namespace DevExpress.XtraBars
 
         Friend Shared Sub Ekle(hedef As ToolStripItemCollection, baglar As List(Of LinkPersistInfo), manager As BarManager)
             For Each l In baglar
-                If l.BeginGroup AndAlso hedef.Count > 0 Then hedef.Add(New ToolStripSeparator)
+                ' Ayraç öğesiyle birlikte gizlenir.
+                If l.BeginGroup AndAlso hedef.Count > 0 Then
+                    Dim ayrac As New ToolStripSeparator With {.Visible = l.Item.Gorunur}
+                    l.Item.Gorunumler.Add(ayrac)
+                    hedef.Add(ayrac)
+                End If
                 hedef.Add(l.MenuOgesi(manager))
             Next
         End Sub
@@ -283,8 +286,6 @@ Namespace DevExpress.XtraBars
         Public Property Name As String = ""
         Public ReadOnly Property LinksPersistInfo As New List(Of LinkPersistInfo)
 
-        Public Sub New()
-        End Sub
         Public Sub New(container As IContainer)
             container?.Add(Me)
         End Sub

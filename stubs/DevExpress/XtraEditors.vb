@@ -42,15 +42,9 @@ Namespace DevExpress.XtraEditors.Controls
         Public Property Image As Image
     End Class
 
+    ' Izgara hücresindeki düğme; ButtonPressedEventArgs.Button olarak geri verilir.
     Public Class EditorButton
-        Public ReadOnly Property Kind As ButtonPredefines
-        Public ReadOnly Property Caption As String
-        Public ReadOnly Property ImageOptions As EditorButtonImageOptions
-
         Public Sub New(kind As ButtonPredefines)
-            Me.Kind = kind
-            Caption = ""
-            ImageOptions = New EditorButtonImageOptions
         End Sub
 
         Public Sub New(kind As ButtonPredefines, caption As String, width As Integer, enabled As Boolean, visible As Boolean,
@@ -58,9 +52,6 @@ Namespace DevExpress.XtraEditors.Controls
                        appearance As AppearanceObject, appearanceHovered As AppearanceObject,
                        appearancePressed As AppearanceObject, appearanceDisabled As AppearanceObject,
                        toolTip As String, tag As Object, superTip As SuperToolTip, toolTipAnchor As ToolTipAnchor)
-            Me.Kind = kind
-            Me.Caption = caption
-            Me.ImageOptions = If(imageOptions, New EditorButtonImageOptions)
         End Sub
     End Class
 
@@ -98,14 +89,6 @@ Namespace DevExpress.XtraEditors.Controls
         End Sub
         Protected Overrides Sub InsertItem(index As Integer, item As RadioGroupItem)
             MyBase.InsertItem(index, item)
-            RaiseEvent Degisti(Me, EventArgs.Empty)
-        End Sub
-        Protected Overrides Sub SetItem(index As Integer, item As RadioGroupItem)
-            MyBase.SetItem(index, item)
-            RaiseEvent Degisti(Me, EventArgs.Empty)
-        End Sub
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
             RaiseEvent Degisti(Me, EventArgs.Empty)
         End Sub
         Protected Overrides Sub ClearItems()
@@ -393,8 +376,6 @@ Namespace DevExpress.XtraEditors
         Private ReadOnly _dugmeler As New List(Of RadioButton)
         Public ReadOnly Property Properties As New RepositoryItemRadioGroup
 
-        Public Event SelectedIndexChanged As EventHandler
-
         Public Sub New()
             Properties.Sahibi = Me
             AddHandler Properties.Items.Degisti, AddressOf Kur
@@ -411,7 +392,6 @@ Namespace DevExpress.XtraEditors
                 For i = 0 To _dugmeler.Count - 1
                     _dugmeler(i).Checked = (i = value)
                 Next
-                RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
             End Set
         End Property
 

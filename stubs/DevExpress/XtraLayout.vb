@@ -5,11 +5,9 @@ Namespace DevExpress.XtraLayout
 
     Public Class LayoutControlItem
         Private ReadOnly _etiket As Label
-        Public ReadOnly Property Control As Control
 
-        Friend Sub New(etiket As Label, control As Control)
+        Friend Sub New(etiket As Label)
             _etiket = etiket
-            Me.Control = control
         End Sub
 
         ' Başlık görünmezse denetim satırın tamamını kaplar.
@@ -40,7 +38,7 @@ Namespace DevExpress.XtraLayout
             control.Dock = DockStyle.Fill
             Controls.Add(etiket, 0, satir)
             Controls.Add(control, 1, satir)
-            Return New LayoutControlItem(etiket, control)
+            Return New LayoutControlItem(etiket)
         End Function
     End Class
 

@@ -67,7 +67,7 @@ Public Module Ekran
     Public Function Yap(eylem As Action, ParamArray cevaplar() As Func(Of Form, Boolean)) As List(Of String)
         Dim gorulen As New List(Of String)
         Dim sira As Integer = 0
-        Dim zaman As New Timer With {.Interval = 150}
+        Dim zaman As New Windows.Forms.Timer With {.Interval = 150}
         AddHandler zaman.Tick, Sub()
                                    Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal AndAlso x.Visible)
                                    If f Is Nothing Then Exit Sub
