@@ -167,13 +167,13 @@ Namespace DevExpress.XtraBars
         End Sub
 
         ' Öğe için bir menü öğesi (alt menüde bağlantıları) kurar.
-        Friend Function MenuOgesi(manager As BarManager) As ToolStripMenuItem
+        Friend Function MenuOgesi() As ToolStripMenuItem
             Dim m As New ToolStripMenuItem(Item.Caption, Item.ImageOptions.Image) With {.Name = Item.Name, .Visible = Item.Gorunur, .Enabled = Item.Enabled}
             If Item.ItemShortcut IsNot Nothing AndAlso Item.ItemShortcut.Key <> Keys.None Then
                 m.ShortcutKeyDisplayString = New KeysConverter().ConvertToString(Item.ItemShortcut.Key)
             End If
             If TypeOf Item Is BarSubItem Then
-                BarManager.Ekle(m.DropDownItems, DirectCast(Item, BarSubItem).LinksPersistInfo, manager)
+                BarManager.Ekle(m.DropDownItems, DirectCast(Item, BarSubItem).LinksPersistInfo)
             Else
                 Dim oge = Item
                 AddHandler m.Click, Sub(s, e) oge.PerformClick()
@@ -237,7 +237,7 @@ Namespace DevExpress.XtraBars
                 Dim serit As New MenuStrip With {.Dock = If(alttaMi, DockStyle.Bottom, DockStyle.Top), .Text = b.Text,
                                                  .ImageScalingSize = New Size(16, 16)}
                 If b IsNot MainMenu Then serit.GripStyle = ToolStripGripStyle.Hidden
-                Ekle(serit.Items, b.LinksPersistInfo, Me)
+                Ekle(serit.Items, b.LinksPersistInfo)
                 Dim yuva = DockControls.FirstOrDefault(Function(d) d.Dock = If(alttaMi, DockStyle.Bottom, DockStyle.Top))
                 If yuva Is Nothing Then
                     Form.Controls.Add(serit)
@@ -253,7 +253,7 @@ Namespace DevExpress.XtraBars
             End If
         End Sub
 
-        Friend Shared Sub Ekle(hedef As ToolStripItemCollection, baglar As List(Of LinkPersistInfo), manager As BarManager)
+        Friend Shared Sub Ekle(hedef As ToolStripItemCollection, baglar As List(Of LinkPersistInfo))
             For Each l In baglar
                 ' Ayraç öğesiyle birlikte gizlenir.
                 If l.BeginGroup AndAlso hedef.Count > 0 Then
@@ -261,7 +261,7 @@ Namespace DevExpress.XtraBars
                     l.Item.Gorunumler.Add(ayrac)
                     hedef.Add(ayrac)
                 End If
-                hedef.Add(l.MenuOgesi(manager))
+                hedef.Add(l.MenuOgesi())
             Next
         End Sub
 
@@ -305,7 +305,7 @@ Namespace DevExpress.XtraBars
                 Next
             Next
             _menu.Items.Clear()
-            BarManager.Ekle(_menu.Items, LinksPersistInfo.Where(Function(l) Manager IsNot Nothing AndAlso Manager.Items.Contains(l.Item)).ToList(), Manager)
+            BarManager.Ekle(_menu.Items, LinksPersistInfo.Where(Function(l) Manager IsNot Nothing AndAlso Manager.Items.Contains(l.Item)).ToList())
             _menu.Show(p)
         End Sub
     End Class

@@ -33,7 +33,8 @@ Namespace Entegrator
     End Class
 
     Public Module Posta
-        Public Klasor As String = Configuration.ConfigurationManager.AppSettings("EntegratorKlasor")
+        ''' <summary>The mailbox folder (setting EntegratorKlasor); a relative one is taken from the program's folder.</summary>
+        Public Klasor As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Configuration.ConfigurationManager.AppSettings("EntegratorKlasor"))
 
 #Region "Belgeler"
         ''' <summary>Documents of one direction ("Gelen"/"Giden") and type ("Invoice"/"DespatchAdvice"), by date.</summary>
@@ -187,7 +188,7 @@ Namespace Entegrator
                 {New String() {"Belge No", b.No}}, {New String() {"ETTN", b.Ettn}}, {New String() {"Senaryo", b.Profil}},
                 {New String() {"Tarih", b.Tarih.ToString("dd.MM.yyyy")}},
                 {New String() {"Gönderici", b.GondericiVkn & " " & b.GondericiUnvan}}, {New String() {"Alıcı", b.AliciVkn & " " & b.AliciUnvan}},
-                {New String() {"Adres", b.AliciAdres}}, {New String() {"Mal Toplamı", b.MalToplam.ToString("N2")}},
+                {New String() {"Alıcı Adresi", b.AliciAdres}}, {New String() {"Mal Toplamı", b.MalToplam.ToString("N2")}},
                 {New String() {"KDV", b.KdvToplam.ToString("N2")}}, {New String() {"Genel Toplam", b.GenelToplam.ToString("N2") & " " & b.ParaBirimi}}}
         End Function
 

@@ -48,8 +48,6 @@ Namespace ObredexEntegratorUyumsoft.SFaturaUyumsoft
     Public Class InvoiceListItem
         Public InvoiceId, DocumentId, TargetTcknVkn, TargetTitle, Type, StatusText, Message, DocumentCurrencyCode As String
         Public Property ExecutionDate As Date
-        Public Property Status As Integer
-        Public Property IsArchived As Boolean
         Public TaxExclusiveAmount, TaxTotal, PayableAmount As Decimal
     End Class
     Public Class InvoiceListResponse
@@ -127,7 +125,7 @@ Namespace ObredexEntegratorUyumsoft.SFaturaUyumsoft
             Return New InvoiceListResponse With {.Value = belgeler.Select(Function(b) New InvoiceListItem With {
                 .InvoiceId = b.No, .DocumentId = b.Ettn, .ExecutionDate = b.Tarih, .Type = b.Profil,
                 .TargetTcknVkn = If(kutu = "Giden", b.AliciVkn, b.GondericiVkn), .TargetTitle = If(kutu = "Giden", b.AliciUnvan, b.GondericiUnvan),
-                .Status = Kod(b), .StatusText = Yazi(Kod(b)), .Message = b.YanitNot, .IsArchived = b.Arsiv,
+                .StatusText = Yazi(Kod(b)), .Message = b.YanitNot,
                 .TaxExclusiveAmount = b.MalToplam, .TaxTotal = b.KdvToplam, .PayableAmount = b.GenelToplam, .DocumentCurrencyCode = b.ParaBirimi}).ToArray}
         End Function
 #End Region

@@ -68,8 +68,6 @@ Namespace ObredexEntegratorUyumsoft.SIrsaliyeUyumsoft
     Public Class DespatchListItem
         Public DespatchId, DocumentId, TargetTcknVkn, TargetTitle, StatusText, Message As String
         Public ExecutionDate As Date
-        Public Status As Integer
-        Public IsArchived As Boolean
         Public TaxExclusiveAmount, TaxTotal, PayableAmount As Decimal
     End Class
     Public Class DespatchListResponse
@@ -154,7 +152,7 @@ Namespace ObredexEntegratorUyumsoft.SIrsaliyeUyumsoft
             Return New DespatchListResponse With {.Value = belgeler.Select(Function(b) New DespatchListItem With {
                 .DespatchId = b.No, .DocumentId = b.Ettn, .ExecutionDate = b.Tarih,
                 .TargetTcknVkn = If(kutu = "Giden", b.AliciVkn, b.GondericiVkn), .TargetTitle = If(kutu = "Giden", b.AliciUnvan, b.GondericiUnvan),
-                .Status = Kod(b), .StatusText = Yazi(Kod(b)), .Message = b.YanitNot, .IsArchived = b.Arsiv,
+                .StatusText = Yazi(Kod(b)), .Message = b.YanitNot,
                 .TaxExclusiveAmount = b.MalToplam, .TaxTotal = b.KdvToplam, .PayableAmount = b.GenelToplam}).ToArray}
         End Function
 #End Region
@@ -165,8 +163,9 @@ Namespace ObredexEntegratorUyumsoft.SIrsaliyeUyumsoft
         ''' All as sent = accepted, all zero = rejected, else partly accepted.
         ''' </summary>
         Public Function SendReceiptAdvice(despatchId As String, receivedQuantities As Decimal()) As FlagResponse
-            Dim b = Kutudan(despatchId, "Gelen", "DespatchAdvice")
-            If b Is Nothing Then Return New FlagResponse With {.Message = "İrsaliye bulunamadı"}
+            Dim b = Posta.Bul(despatchId)
+            If b Is Nothing OrElse b.Tur <> "DespatchAdvice" Then Return New FlagResponse With {.Message = "İrsaliye bulunamadı"}
+            If b.Yon <> "Gelen" Then Return New FlagResponse With {.Message = "Yalnız gelen irsaliye yanıtlanabilir"}
             If b.Durum <> "Bekliyor" Then Return New FlagResponse With {.Message = "İrsaliye yanıtlanamaz, durumu: " & Yazi(Kod(b))}
             If receivedQuantities.Length <> b.Satirlar.Count Then Return New FlagResponse With {.Message = "Satır sayısı irsaliyeninkiyle aynı olmalı"}
             b.Teslim = receivedQuantities.ToList
