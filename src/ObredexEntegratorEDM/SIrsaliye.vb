@@ -32,8 +32,9 @@ Public Class SIrsaliye
 
     Private Function Bul(BasTar As Date?, BitTar As Date?, _Yon As Yon, EvrakNo As String, Vkn As String, Unvan As String,
                          Ettn As String, SadeceBaslik As String, IcerikTipi As DESPATCH_CONTENT_TYPE, DurumKodu As String) As DESPATCH()
+        ' ETTN ile getirilen belgeye durum süzgeci uygulanmaz (görüntüleyici "IrsaliyeDurum" verir).
         Dim Anahtar As New DESPATCH_SEARCH_KEY With {.START_DATE = BasTar, .END_DATE = BitTar, .DIRECTION = If(_Yon = Yon.Giden, "OUT", "IN"),
-            .ID = EvrakNo, .VKN = Vkn, .TITLE = Unvan, .UUID = Ettn, .STATUS = If(DurumKodu, "")}
+            .ID = EvrakNo, .VKN = Vkn, .TITLE = Unvan, .UUID = Ettn, .STATUS = If(String.IsNullOrEmpty(Ettn), If(DurumKodu, ""), "")}
         Return Servis.GetDespatch(Anahtar, SadeceBaslik, IcerikTipi)
     End Function
 #End Region

@@ -46,6 +46,7 @@ Public Class EdmTests
         Return Function(f)
                    If Not TypeOf f Is FrmEGoruntuleyici Then Return False
                    sonuc.Add(Tum(f).OfType(Of PictureBox).Count)
+                   Console.WriteLine("HATA " & DirectCast(f, FrmEGoruntuleyici).UserObredexPreview1.Path & " " & Tum(f).OfType(Of Label).Select(Function(l) l.Text & l.Visible).Aggregate("", Function(a, x) a & "|" & x))
                    f.Close()
                    Return True
                End Function
@@ -217,7 +218,7 @@ Public Class EdmTests
                ObredexCommon.Islemler.EntegratorType = ObredexCommon.Obredex.Enums.EnumsEntegrator.Edm
                Dim beklenen As New Dictionary(Of Yon, String()) From {
                    {Yon.Gelen, {"201,202", "", "", "", "", "201,202"}},
-                   {Yon.Giden, {"", "", "401", "", "", "", "", "401"}}}
+                   {Yon.Giden, {"", "", "401", "", "", "", "401", "401"}}}
                For Each y In beklenen.Keys
                    Dim f As New FrmListIrsaliye(y)
                    f.Show()
