@@ -258,7 +258,7 @@ Partial Public Class FrmListFatura
                         ' Rejecting needs an explanation. Cancelling the dialog or leaving it
                         ' empty exits before any invoice is touched. One explanation is sent for
                         ' every selected row.
-                        If aciklamaForm.Aciklama.ToString() <> "" Then aciklama2 = {aciklamaForm.Aciklama} Else : Exit Sub
+                        If aciklamaForm.Aciklama.ToString() <> "" Then aciklama2 = {aciklamaForm.Aciklama} Else Exit Sub
                     Else : Exit Sub
                     End If
                     Dim SFat As New ObredexEntegratorUyumsoft.SFatura

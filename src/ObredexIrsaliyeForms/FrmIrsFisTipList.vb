@@ -51,13 +51,9 @@ Public Class FrmIrsFisTipList
         End Try
     End Sub
 
-    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
-        If keyData = Keys.Enter AndAlso GridControl1.ContainsFocus Then
-            Sec()
-            Return True
-        End If
-        Return MyBase.ProcessCmdKey(msg, keyData)
-    End Function
+    Private Sub GridControl1_EditorKeyDown(sender As Object, e As KeyEventArgs) Handles GridControl1.EditorKeyDown
+        If e.KeyCode = Keys.Enter Then Sec()
+    End Sub
 
     Private Sub btnSec_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSec.ItemClick
         Sec()

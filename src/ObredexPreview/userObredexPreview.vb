@@ -15,6 +15,8 @@ Public Class userObredexPreview
         Next
         lblHata.Visible = False
 
+        ' pdftoppm gets the path as mono resolves it: a Windows "\" separator becomes "/".
+        If IO.Path.DirectorySeparatorChar = "/"c Then path = path.Replace("\"c, "/"c)
         Dim klasor As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
         IO.Directory.CreateDirectory(klasor)
         Try

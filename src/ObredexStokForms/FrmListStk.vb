@@ -59,19 +59,14 @@ Public Class FrmListStk
         End Try
     End Sub
 
-    ''' <summary>Enter: arama kutusunda listeler, listede seçer.</summary>
-    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
-        If keyData = Keys.Enter Then
-            If txtAra.ContainsFocus Then
-                Listele()
-                Return True
-            ElseIf GridControl1.ContainsFocus Then
-                Sec()
-                Return True
-            End If
-        End If
-        Return MyBase.ProcessCmdKey(msg, keyData)
-    End Function
+    ''' <summary>Enter: arama kutusunda yeniden listeler, listede seçer.</summary>
+    Private Sub txtAra_KeyDown(sender As Object, e As KeyEventArgs) Handles txtAra.KeyDown
+        If e.KeyCode = Keys.Enter Then Listele()
+    End Sub
+
+    Private Sub GridControl1_EditorKeyDown(sender As Object, e As KeyEventArgs) Handles GridControl1.EditorKeyDown
+        If e.KeyCode = Keys.Enter Then Sec()
+    End Sub
 #End Region
 
 #Region "BUTONLAR"

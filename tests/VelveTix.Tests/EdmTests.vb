@@ -46,7 +46,6 @@ Public Class EdmTests
         Return Function(f)
                    If Not TypeOf f Is FrmEGoruntuleyici Then Return False
                    sonuc.Add(Tum(f).OfType(Of PictureBox).Count)
-                   Console.WriteLine("HATA " & DirectCast(f, FrmEGoruntuleyici).UserObredexPreview1.Path & " " & Tum(f).OfType(Of Label).Select(Function(l) l.Text & l.Visible).Aggregate("", Function(a, x) a & "|" & x))
                    f.Close()
                    Return True
                End Function

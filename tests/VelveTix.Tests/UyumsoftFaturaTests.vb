@@ -149,7 +149,7 @@ Public Class UyumsoftFaturaTests
     <Fact>
     Public Sub OnayVeRedAciklamayla_BosAciklamaVeIkinciYanitReddedilir()
         ' (düğme, açıklama, yeni durum, radyo, mesaj, ikinci yanıt düğmesi)
-        For Each c In {("Onay", "", "Kabul", 7, "1 Adet Fatura Onaylandı ...", "Red"), ("Red", "Eksik teslim", "Red", 9, "1 Adet Fatura Reddedildi ...", "Onay")}
+        For Each c In {("Red", "Eksik teslim", "Red", 9, "1 Adet Fatura Reddedildi ...", "Onay"), ("Onay", "", "Kabul", 7, "1 Adet Fatura Onaylandı ...", "Red")}
             UI(Sub()
                    Dim f = Fatura(Yon.Gelen)
                    Dim dugme = Function(ad As String) If(ad = "Onay", f.btnOnayla, f.btnReddet)
