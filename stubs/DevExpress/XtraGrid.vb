@@ -698,15 +698,23 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ''' A header dragged onto another: the column takes that place and the visible columns are renumbered.
         ''' </summary>
         Friend Sub KolonTasi(kolon As GridColumn, hedef As GridColumn)
+            KolonYerlestir(kolon, VisibleColumns.IndexOf(hedef))
+        End Sub
+
+        ''' <summary>
+        ''' Puts the column at that place among the visible ones and renumbers them; False while initializing.
+        ''' </summary>
+        Friend Function KolonYerlestir(kolon As GridColumn, yer As Integer) As Boolean
+            If _grid Is Nothing OrElse _grid.Baslatiliyor OrElse _baslatiliyor > 0 Then Return False
             Dim liste = VisibleColumns
-            Dim yer = liste.IndexOf(hedef)
             liste.Remove(kolon)
-            liste.Insert(yer, kolon)
+            liste.Insert(Math.Min(yer, liste.Count), kolon)
             For i = 0 To liste.Count - 1
                 liste(i).SiraAl(i)
             Next
             Kur()
-        End Sub
+            Return True
+        End Function
 
         Private Sub Tablo_CurrentCellChanged(sender As Object, e As EventArgs)
             Dim h = _grid.Tablo.CurrentCell
@@ -891,6 +899,8 @@ Namespace DevExpress.XtraGrid.Columns
                 Return _sira
             End Get
             Set(value As Integer)
+                ' On a set-up view a new place moves the column and renumbers the others.
+                If View IsNot Nothing AndAlso value >= 0 AndAlso View.KolonYerlestir(Me, value) Then Exit Property
                 _sira = Math.Max(value, -1)
                 Degisti()
             End Set

@@ -75,7 +75,7 @@ Public Module Ekran
                                    Dim yazi As String = If(alan Is Nothing, f.Text, CStr(alan.GetValue(f)))
                                    If sira >= cevaplar.Length Then
                                        gorulen.Add(yazi)
-                                       Dugme(f, "Cancel", "İptal", "Vazgeç", "No", "OK")
+                                       Iptal(f)
                                    ElseIf cevaplar(sira)(f) Then
                                        gorulen.Add(yazi)
                                        sira += 1
@@ -93,7 +93,11 @@ Public Module Ekran
 
     ''' <summary>Presses OK (Tamam, Yes, Save).</summary>
     Public ReadOnly Tamam As Func(Of Form, Boolean) = Function(f) Dugme(f, "OK", "Tamam", "Yes", "Kaydet")
-    Public ReadOnly Iptal As Func(Of Form, Boolean) = Function(f) Dugme(f, "Cancel", "İptal", "Vazgeç", "No")
+    '''<summary>Presses Cancel (İptal, Vazgeç, No), or closes a window that has none.</summary>
+    Public ReadOnly Iptal As Func(Of Form, Boolean) = Function(f)
+                                                           If Not Dugme(f, "Cancel", "İptal", "Vazgeç", "No") Then f.Close()
+                                                           Return True
+                                                       End Function
 
     ''' <summary>Types the text into the dialog's first text box, then presses OK.</summary>
     Public Function Yaz(metin As String) As Func(Of Form, Boolean)
