@@ -650,18 +650,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Get
         End Property
 
-        Public Sub BestFitColumns()
-            If _grid Is Nothing Then Exit Sub
-            _kuruluyor = True
-            For Each dk As DataGridViewColumn In _grid.Tablo.Columns
-                Dim g = dk.GetPreferredWidth(DataGridViewAutoSizeColumnMode.AllCells, True)
-                dk.FillWeight = g
-                dk.Width = g
-                DirectCast(dk.Tag, GridColumn).GenislikAl(g)
-            Next
-            _kuruluyor = False
-        End Sub
-
         Public Sub SaveLayoutToXml(path As String)
             Dim x As New XElement("Layout")
             For Each k In Columns
