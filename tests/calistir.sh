@@ -10,7 +10,7 @@ sql=$!
 trap 'kill $sql 2>/dev/null; rm -f "$db"' EXIT
 for i in $(seq 50); do (echo > /dev/tcp/127.0.0.1/14333) 2>/dev/null && break; sleep 0.2; done
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
-MONO_IOMAP=all xvfb-run -a mono "$runner" tests/VelveTix.Tests/bin/Debug/VelveTix.Tests.dll -parallel none | tee /tmp/velvetix-tests.log
+MONO_IOMAP=all timeout 1200 xvfb-run -a mono "$runner" tests/VelveTix.Tests/bin/Debug/VelveTix.Tests.dll -parallel none | tee /tmp/velvetix-tests.log
 rc=${PIPESTATUS[0]}
 ozet=$(grep -E "Total: [0-9]+" /tmp/velvetix-tests.log | tail -1)
 toplam=$(sed -E 's/.*Total: ([0-9]+).*/\1/' <<< "$ozet"); hata=$(sed -E 's/.*Errors: ([0-9]+).*/\1/' <<< "$ozet")

@@ -59,6 +59,7 @@ Public Class FrmListIrsaliyeKalem
     ''' </summary>
     Private Sub btnYanitla_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYanitla.ItemClick
         Try
+            GridViewKalem.PostEditor()
             Dim Miktarlar As Decimal() = Kalemler.Rows.Cast(Of DataRow).Select(Function(r) If(IsDBNull(r("TESLIM")), 0D, CDec(r("TESLIM")))).ToArray
             Dim Sonuc = New SIrsaliye().IrsaliyeYanitla(Ettn, Miktarlar)
             If Sonuc.Value Then

@@ -208,6 +208,13 @@ Namespace DevExpress.XtraBars
     Public Class BarDockControl
         Inherits Panel
         Public Property Manager As BarManager
+
+        ' Boşken yer kaplamaz; üstteki, menü şeridi kadar yükselir.
+        Protected Overrides ReadOnly Property DefaultSize As Size
+            Get
+                Return Size.Empty
+            End Get
+        End Property
     End Class
 
     Public Class BarManager

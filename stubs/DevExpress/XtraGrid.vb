@@ -638,6 +638,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Sub Focus()
             If _grid IsNot Nothing Then _grid.Focus()
         End Sub
+
+        ''' <summary>Saves the value of the cell being edited into the data.</summary>
+        Public Sub PostEditor()
+            If _grid IsNot Nothing Then _grid.Tablo.EndEdit()
+        End Sub
 #End Region
 
 #Region "Kolonlar ve düzen"

@@ -21,25 +21,11 @@ Namespace Obredex.Editors
             Dim dosya As String = IO.Path.Combine(_layoutPath, _kulKod, formName & "." & view.Name & ".xml")
             If IO.File.Exists(dosya) Then view.RestoreLayoutFromXml(dosya)
 
-            Dim kaydet As FormClosedEventHandler =
+            AddHandler view.GridControl.FindForm().FormClosed,
                 Sub(s, e)
                     IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(dosya))
                     view.SaveLayoutToXml(dosya)
                 End Sub
-
-            Dim frm As Form = view.GridControl.FindForm()
-            If frm IsNot Nothing Then
-                AddHandler frm.FormClosed, kaydet
-            Else
-                ' The grid is not on a form yet: hook the form once the grid's handle exists.
-                Dim baglandi As Boolean = False
-                AddHandler view.GridControl.HandleCreated,
-                    Sub(s, e)
-                        If baglandi Then Exit Sub
-                        baglandi = True
-                        AddHandler view.GridControl.FindForm().FormClosed, kaydet
-                    End Sub
-            End If
         End Sub
     End Class
 End Namespace
