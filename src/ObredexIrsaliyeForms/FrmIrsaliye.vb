@@ -1,4 +1,3 @@
-Imports System.Data.SqlClient
 Imports ObredexCommon
 Imports ObredexCommon.Obredex.Data.Eta.Models.ModelIrsaliyeGrup
 
@@ -34,16 +33,6 @@ Public Class FrmIrsaliye
         lblToplam.Text = String.Format("Mal Toplamı : {0:N2}     KDV : {1:N2}     Genel Toplam : {2:N2}", Fis.IRSFISMALTOP, Fis.IRSFISKDVTUTARI, Fis.IRSFISGENTOPLAM)
         GridControl1.DataSource = Fis.IRSHAREKET
     End Sub
-
-    ''' <summary>Kolon listesinden parametreli INSERT kurar ve çalıştırır.</summary>
-    Sub Ekle(Com As SqlCommand, Tablo As String, Nesne As Object, Kolonlar() As String)
-        Com.CommandText = "INSERT INTO " & Tablo & " (" & String.Join(",", Kolonlar) & ") VALUES (@" & String.Join(",@", Kolonlar) & ")"
-        Com.Parameters.Clear()
-        For Each Kolon As String In Kolonlar
-            Com.Parameters.AddWithValue("@" & Kolon, CallByName(Nesne, Kolon, CallType.Get))
-        Next
-        Com.ExecuteNonQuery()
-    End Sub
 #End Region
 
 #Region "BUTONLAR"
@@ -59,30 +48,7 @@ Public Class FrmIrsaliye
             Fis.IRSFISADRES3 = txtAdres3.Text.Trim
             Fis.IRSFISACIKLAMA1 = txtEttn.Text.Trim
 
-            ' İşlem T-SQL ile açılır: fiş ve satırları ya hep birlikte yazılır ya hiç.
-            Using Baglan As New SqlConnection(Islemler.Command.Connection.ConnectionString)
-                Baglan.Open()
-                Dim Com As New SqlCommand("BEGIN TRANSACTION", Baglan)
-                Com.ExecuteNonQuery()
-                Try
-                    Ekle(Com, "IRSFIS", Fis, FisKolonlar)
-                    Com.CommandText = "SELECT @@IDENTITY"
-                    Com.Parameters.Clear()
-                    Fis.IRSFISREFNO = CInt(Com.ExecuteScalar)
-                    For Each Har As IRSHAR In Fis.IRSHAREKET
-                        Har.IRSHARFISREFNO = Fis.IRSFISREFNO
-                        Ekle(Com, "IRSHAR", Har, HarKolonlar)
-                    Next
-                    Com.CommandText = "COMMIT TRANSACTION"
-                    Com.Parameters.Clear()
-                    Com.ExecuteNonQuery()
-                Catch
-                    Com.CommandText = "ROLLBACK TRANSACTION"
-                    Com.Parameters.Clear()
-                    Com.ExecuteNonQuery()
-                    Throw
-                End Try
-            End Using
+            Fis.IRSFISREFNO = Obredex.Data.FisKayit.Yaz("IRSFIS", Fis, FisKolonlar, "IRSHAR", Fis.IRSHAREKET, HarKolonlar)
             DialogResult = DialogResult.OK
         Catch ex As Exception
             Msg.Hata(ex)
