@@ -1,72 +1,13 @@
-Imports System.Data.SqlClient
-Imports ObredexCommon
 Imports ObredexCommon.Obredex.Enums.Eta
 
 ''' <summary>
-''' İrsaliye fiş tipleri (IRSFT) listesi, verilen yönde (alış / satış). Seçilen tip Result.Item(0).FisTipNo'dur.
+''' İrsaliye fiş tipleri (IRSFT) listesi, verilen yönde (alış / satış).
 ''' </summary>
 Public Class FrmIrsFisTipList
+    Inherits ObredexForms.FrmFisTipList
 
-    Public Result As New List(Of FisTipSecim)
-    Dim Gc As Gcflag
-    Dim IlkFisTipNo As Integer
-    Dim Msg As New ObredexCommon.Obredex.Editors.Messages(Islemler.ApplicationName)
-
-#Region "ÖNYÜKLEME"
-    ''' <summary>_FisTipNo: ilk odaklanacak fiş tipi; 0 ise ilk satır.</summary>
     Public Sub New(ByVal _Gc As Gcflag, ByVal _FisTipNo As Integer)
-        InitializeComponent()
-        Gc = _Gc
-        IlkFisTipNo = _FisTipNo
+        MyBase.New("IRSFT", _Gc, _FisTipNo)
+        Text = "İrsaliye Fiş Tipleri"
     End Sub
-
-    Private Sub FrmIrsFisTipList_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Try
-            Using Baglan As New SqlConnection(Islemler.Command.Connection.ConnectionString)
-                Dim Com As New SqlCommand("SELECT IRSFTKOD,IRSFTACIKLAMA FROM IRSFT WHERE IRSFTGCFLAG=@GC ORDER BY IRSFTKOD", Baglan)
-                Com.Parameters.AddWithValue("@GC", CInt(Gc))
-                Dim Dt As New DataTable
-                Dim Da As New SqlDataAdapter(Com)
-                Da.Fill(Dt)
-                GridControl1.DataSource = Dt
-            End Using
-            For i As Integer = 0 To GridViewFisTip.DataRowCount - 1
-                If i = 0 Or GridViewFisTip.GetRowCellValue(i, "IRSFTKOD") = IlkFisTipNo Then GridViewFisTip.FocusedRowHandle = i
-            Next
-        Catch ex As Exception
-            Msg.Hata(ex)
-        End Try
-    End Sub
-#End Region
-
-#Region "SEÇİM"
-    Sub Sec()
-        Try
-            If GridViewFisTip.DataRowCount = 0 Or GridViewFisTip.FocusedRowHandle < 0 Then Exit Sub
-            Result.Clear()
-            Result.Add(New FisTipSecim With {.FisTipNo = CInt(GridViewFisTip.GetFocusedRowCellValue("IRSFTKOD"))})
-            DialogResult = DialogResult.OK
-        Catch ex As Exception
-            Msg.Hata(ex)
-        End Try
-    End Sub
-
-    Private Sub GridControl1_EditorKeyDown(sender As Object, e As KeyEventArgs) Handles GridControl1.EditorKeyDown
-        If e.KeyCode = Keys.Enter Then Sec()
-    End Sub
-
-    Private Sub btnSec_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSec.ItemClick
-        Sec()
-    End Sub
-
-    Private Sub GridControl1_DoubleClick(sender As Object, e As EventArgs) Handles GridControl1.DoubleClick
-        Sec()
-    End Sub
-#End Region
-
-End Class
-
-''' <summary>FrmIrsFisTipList'in seçtiği fiş tipi.</summary>
-Public Class FisTipSecim
-    Public Property FisTipNo As Integer
 End Class

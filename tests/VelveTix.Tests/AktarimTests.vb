@@ -67,11 +67,11 @@ Public Class AktarimTests
 
     ''' <summary>Fiş tipi listesinde tipi seçip Seç'e basar; listelenen tipleri Iz'e yazar.</summary>
     Private Function FatTip(no As Integer) As Func(Of Form, Boolean)
-        Return Cevap(Of FrmFatFisTipList)(Sub(f) Secip(f.GridViewFisTip, "FATFTKOD", no.ToString, f.btnSec))
+        Return Cevap(Of FrmFatFisTipList)(Sub(f) Secip(f.GridViewFisTip, "FISTIPNO", no.ToString, f.btnSec))
     End Function
 
     Private Function IrsTip(no As Integer) As Func(Of Form, Boolean)
-        Return Cevap(Of FrmIrsFisTipList)(Sub(f) Secip(f.GridViewFisTip, "IRSFTKOD", no.ToString, f.btnSec))
+        Return Cevap(Of FrmIrsFisTipList)(Sub(f) Secip(f.GridViewFisTip, "FISTIPNO", no.ToString, f.btnSec))
     End Function
 
     ''' <summary>Stok listesinde kartı seçer; aramayı ve listelenen kodları Iz'e yazar.</summary>

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class FrmFatFisTipList
+Partial Class FrmFisTipList
     Inherits DevExpress.XtraEditors.XtraForm
 
     'Form overrides dispose to clean up the component list.
@@ -23,8 +23,8 @@ Partial Class FrmFatFisTipList
         Me.barDockControlTop = New DevExpress.XtraBars.BarDockControl()
         Me.GridControl1 = New DevExpress.XtraGrid.GridControl()
         Me.GridViewFisTip = New DevExpress.XtraGrid.Views.Grid.GridView()
-        Me.colFATFTKOD = New DevExpress.XtraGrid.Columns.GridColumn()
-        Me.colFATFTACIKLAMA = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colFISTIPNO = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colACIKLAMA = New DevExpress.XtraGrid.Columns.GridColumn()
         CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -63,38 +63,38 @@ Partial Class FrmFatFisTipList
         '
         'GridViewFisTip
         '
-        Me.GridViewFisTip.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colFATFTKOD, Me.colFATFTACIKLAMA})
+        Me.GridViewFisTip.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colFISTIPNO, Me.colACIKLAMA})
         Me.GridViewFisTip.GridControl = Me.GridControl1
         Me.GridViewFisTip.Name = "GridViewFisTip"
         Me.GridViewFisTip.OptionsBehavior.Editable = False
         '
-        'colFATFTKOD
+        'colFISTIPNO
         '
-        Me.colFATFTKOD.Caption = "Fiş Tipi"
-        Me.colFATFTKOD.FieldName = "FATFTKOD"
-        Me.colFATFTKOD.Name = "colFATFTKOD"
-        Me.colFATFTKOD.Visible = True
-        Me.colFATFTKOD.VisibleIndex = 0
+        Me.colFISTIPNO.Caption = "Fiş Tipi"
+        Me.colFISTIPNO.FieldName = "FISTIPNO"
+        Me.colFISTIPNO.Name = "colFISTIPNO"
+        Me.colFISTIPNO.Visible = True
+        Me.colFISTIPNO.VisibleIndex = 0
         '
-        'colFATFTACIKLAMA
+        'colACIKLAMA
         '
-        Me.colFATFTACIKLAMA.Caption = "Açıklama"
-        Me.colFATFTACIKLAMA.FieldName = "FATFTACIKLAMA"
-        Me.colFATFTACIKLAMA.Name = "colFATFTACIKLAMA"
-        Me.colFATFTACIKLAMA.Visible = True
-        Me.colFATFTACIKLAMA.VisibleIndex = 1
-        Me.colFATFTACIKLAMA.Width = 250
+        Me.colACIKLAMA.Caption = "Açıklama"
+        Me.colACIKLAMA.FieldName = "ACIKLAMA"
+        Me.colACIKLAMA.Name = "colACIKLAMA"
+        Me.colACIKLAMA.Visible = True
+        Me.colACIKLAMA.VisibleIndex = 1
+        Me.colACIKLAMA.Width = 250
         '
-        'FrmFatFisTipList
+        'FrmFisTipList
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(420, 300)
         Me.Controls.Add(Me.GridControl1)
         Me.Controls.Add(Me.barDockControlTop)
-        Me.Name = "FrmFatFisTipList"
+        Me.Name = "FrmFisTipList"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "Fatura Fiş Tipleri"
+        Me.Text = "Fiş Tipleri"
         CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
@@ -106,6 +106,6 @@ Partial Class FrmFatFisTipList
     Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
     Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
     Friend WithEvents GridViewFisTip As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents colFATFTKOD As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents colFATFTACIKLAMA As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colFISTIPNO As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colACIKLAMA As DevExpress.XtraGrid.Columns.GridColumn
 End Class
