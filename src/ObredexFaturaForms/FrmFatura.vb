@@ -6,15 +6,20 @@ Imports ObredexCommon.Obredex.Data.Eta.Models.ModelFaturaGrup
 ''' FATHAR'a tek işlemde yazar ve OK ile kapanır; Vazgeç hiçbir şey yazmadan kapanır.
 ''' </summary>
 Public Class FrmFatura
+    Inherits ObredexForms.FrmFisAktar
 
     Dim Fis As New FATFIS
-    Dim Msg As New ObredexCommon.Obredex.Editors.Messages(Islemler.ApplicationName)
 
     ''' <summary>Yazılan fiş ve satır kolonları; değerler modelin aynı adlı özelliklerinden gelir.</summary>
     ReadOnly FisKolonlar() As String = {"FATFTKOD", "FATFISTAR", "FATFISCARKOD", "FATFISVERHESNO", "FATFISCARUNVAN", "FATFISEVRAKNO1",
         "FATFISOZKOD3", "FATFISMALTOP", "FATFISKDVTUTARI", "FATFISGENTOPLAM", "FATFISDOVKOD", "FATFISONAYKOD", "FATFISONAYNOT",
         "FATFISACIKLAMA1", "FATFISADRES1", "FATFISADRES2", "FATFISADRES3"}
     ReadOnly HarKolonlar() As String = {"FATHARFISREFNO", "FATHARSTKKOD", "FATHARSTKCINS", "FATHARMIKTAR", "FATHARBIRIM", "FATHARFIYAT", "FATHARKDVORAN", "FATHARTUTAR"}
+
+    Public Sub New()
+        MyBase.New("FATHAR")
+        Text = "Fatura Aktarımı"
+    End Sub
 
 #Region "AKTARIM"
     ''' <summary>Belgeyi (stok kodları eşleştirilmiş) seçilen fiş tipiyle forma doldurur.</summary>
@@ -53,10 +58,6 @@ Public Class FrmFatura
         Catch ex As Exception
             Msg.Hata(ex)
         End Try
-    End Sub
-
-    Private Sub btnVazgec_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnVazgec.ItemClick
-        DialogResult = DialogResult.Cancel
     End Sub
 #End Region
 

@@ -6,15 +6,20 @@ Imports ObredexCommon.Obredex.Data.Eta.Models.ModelIrsaliyeGrup
 ''' IRSHAR'a tek işlemde yazar ve OK ile kapanır; Vazgeç hiçbir şey yazmadan kapanır.
 ''' </summary>
 Public Class FrmIrsaliye
+    Inherits ObredexForms.FrmFisAktar
 
     Dim Fis As New IRSFIS
-    Dim Msg As New ObredexCommon.Obredex.Editors.Messages(Islemler.ApplicationName)
 
     ''' <summary>Yazılan fiş ve satır kolonları; değerler modelin aynı adlı özelliklerinden gelir.</summary>
     ReadOnly FisKolonlar() As String = {"IRSFISTIPI", "IRSFISTAR", "IRSFISCARKOD", "IRSFISVERHESNO", "IRSFISCARUNVAN", "IRSFISEVRAKNO1",
         "IRSFISMALTOP", "IRSFISKDVTUTARI", "IRSFISGENTOPLAM", "IRSFISONAYKOD", "IRSFISONAYNOT",
         "IRSFISACIKLAMA1", "IRSFISADRES1", "IRSFISADRES2", "IRSFISADRES3"}
     ReadOnly HarKolonlar() As String = {"IRSHARFISREFNO", "IRSHARSTKKOD", "IRSHARSTKCINS", "IRSHARMIKTAR", "IRSHARBIRIM", "IRSHARFIYAT", "IRSHARKDVORAN", "IRSHARTUTAR"}
+
+    Public Sub New()
+        MyBase.New("IRSHAR")
+        Text = "İrsaliye Aktarımı"
+    End Sub
 
 #Region "AKTARIM"
     ''' <summary>Belgeyi (stok kodları eşleştirilmiş) seçilen fiş tipiyle forma doldurur.</summary>
@@ -53,10 +58,6 @@ Public Class FrmIrsaliye
         Catch ex As Exception
             Msg.Hata(ex)
         End Try
-    End Sub
-
-    Private Sub btnVazgec_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnVazgec.ItemClick
-        DialogResult = DialogResult.Cancel
     End Sub
 #End Region
 

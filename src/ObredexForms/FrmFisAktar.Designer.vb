@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class FrmFatura
+Partial Class FrmFisAktar
     Inherits DevExpress.XtraEditors.XtraForm
 
     'Form overrides dispose to clean up the component list.
@@ -42,13 +42,13 @@ Partial Class FrmFatura
         Me.txtEttn = New DevExpress.XtraEditors.TextEdit()
         Me.GridControl1 = New DevExpress.XtraGrid.GridControl()
         Me.GridViewHar = New DevExpress.XtraGrid.Views.Grid.GridView()
-        Me.colFATHARSTKKOD = New DevExpress.XtraGrid.Columns.GridColumn()
-        Me.colFATHARSTKCINS = New DevExpress.XtraGrid.Columns.GridColumn()
-        Me.colFATHARMIKTAR = New DevExpress.XtraGrid.Columns.GridColumn()
-        Me.colFATHARBIRIM = New DevExpress.XtraGrid.Columns.GridColumn()
-        Me.colFATHARFIYAT = New DevExpress.XtraGrid.Columns.GridColumn()
-        Me.colFATHARKDVORAN = New DevExpress.XtraGrid.Columns.GridColumn()
-        Me.colFATHARTUTAR = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colSTKKOD = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colSTKCINS = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colMIKTAR = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colBIRIM = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colFIYAT = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colKDVORAN = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colTUTAR = New DevExpress.XtraGrid.Columns.GridColumn()
         Me.PanelControl2 = New DevExpress.XtraEditors.PanelControl()
         Me.lblToplam = New DevExpress.XtraEditors.LabelControl()
         Me.PanelControl1.SuspendLayout()
@@ -189,73 +189,73 @@ Partial Class FrmFatura
         '
         'GridViewHar
         '
-        Me.GridViewHar.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colFATHARSTKKOD, Me.colFATHARSTKCINS, Me.colFATHARMIKTAR, Me.colFATHARBIRIM, Me.colFATHARFIYAT, Me.colFATHARKDVORAN, Me.colFATHARTUTAR})
+        Me.GridViewHar.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colSTKKOD, Me.colSTKCINS, Me.colMIKTAR, Me.colBIRIM, Me.colFIYAT, Me.colKDVORAN, Me.colTUTAR})
         Me.GridViewHar.GridControl = Me.GridControl1
         Me.GridViewHar.Name = "GridViewHar"
         Me.GridViewHar.OptionsBehavior.Editable = False
         '
-        'colFATHARSTKKOD
+        'colSTKKOD
         '
-        Me.colFATHARSTKKOD.Caption = "Stok Kodu"
-        Me.colFATHARSTKKOD.FieldName = "FATHARSTKKOD"
-        Me.colFATHARSTKKOD.Name = "colFATHARSTKKOD"
-        Me.colFATHARSTKKOD.Visible = True
-        Me.colFATHARSTKKOD.VisibleIndex = 0
-        Me.colFATHARSTKKOD.Width = 120
+        Me.colSTKKOD.Caption = "Stok Kodu"
+        Me.colSTKKOD.FieldName = "STKKOD"
+        Me.colSTKKOD.Name = "colSTKKOD"
+        Me.colSTKKOD.Visible = True
+        Me.colSTKKOD.VisibleIndex = 0
+        Me.colSTKKOD.Width = 120
         '
-        'colFATHARSTKCINS
+        'colSTKCINS
         '
-        Me.colFATHARSTKCINS.Caption = "Stok Cinsi"
-        Me.colFATHARSTKCINS.FieldName = "FATHARSTKCINS"
-        Me.colFATHARSTKCINS.Name = "colFATHARSTKCINS"
-        Me.colFATHARSTKCINS.Visible = True
-        Me.colFATHARSTKCINS.VisibleIndex = 1
-        Me.colFATHARSTKCINS.Width = 250
+        Me.colSTKCINS.Caption = "Stok Cinsi"
+        Me.colSTKCINS.FieldName = "STKCINS"
+        Me.colSTKCINS.Name = "colSTKCINS"
+        Me.colSTKCINS.Visible = True
+        Me.colSTKCINS.VisibleIndex = 1
+        Me.colSTKCINS.Width = 250
         '
-        'colFATHARMIKTAR
+        'colMIKTAR
         '
-        Me.colFATHARMIKTAR.Caption = "Miktar"
-        Me.colFATHARMIKTAR.FieldName = "FATHARMIKTAR"
-        Me.colFATHARMIKTAR.Name = "colFATHARMIKTAR"
-        Me.colFATHARMIKTAR.Visible = True
-        Me.colFATHARMIKTAR.VisibleIndex = 2
-        Me.colFATHARMIKTAR.Width = 80
+        Me.colMIKTAR.Caption = "Miktar"
+        Me.colMIKTAR.FieldName = "MIKTAR"
+        Me.colMIKTAR.Name = "colMIKTAR"
+        Me.colMIKTAR.Visible = True
+        Me.colMIKTAR.VisibleIndex = 2
+        Me.colMIKTAR.Width = 80
         '
-        'colFATHARBIRIM
+        'colBIRIM
         '
-        Me.colFATHARBIRIM.Caption = "Birim"
-        Me.colFATHARBIRIM.FieldName = "FATHARBIRIM"
-        Me.colFATHARBIRIM.Name = "colFATHARBIRIM"
-        Me.colFATHARBIRIM.Visible = True
-        Me.colFATHARBIRIM.VisibleIndex = 3
-        Me.colFATHARBIRIM.Width = 70
+        Me.colBIRIM.Caption = "Birim"
+        Me.colBIRIM.FieldName = "BIRIM"
+        Me.colBIRIM.Name = "colBIRIM"
+        Me.colBIRIM.Visible = True
+        Me.colBIRIM.VisibleIndex = 3
+        Me.colBIRIM.Width = 70
         '
-        'colFATHARFIYAT
+        'colFIYAT
         '
-        Me.colFATHARFIYAT.Caption = "Fiyat"
-        Me.colFATHARFIYAT.FieldName = "FATHARFIYAT"
-        Me.colFATHARFIYAT.Name = "colFATHARFIYAT"
-        Me.colFATHARFIYAT.Visible = True
-        Me.colFATHARFIYAT.VisibleIndex = 4
-        Me.colFATHARFIYAT.Width = 90
+        Me.colFIYAT.Caption = "Fiyat"
+        Me.colFIYAT.FieldName = "FIYAT"
+        Me.colFIYAT.Name = "colFIYAT"
+        Me.colFIYAT.Visible = True
+        Me.colFIYAT.VisibleIndex = 4
+        Me.colFIYAT.Width = 90
         '
-        'colFATHARKDVORAN
+        'colKDVORAN
         '
-        Me.colFATHARKDVORAN.Caption = "KDV %"
-        Me.colFATHARKDVORAN.FieldName = "FATHARKDVORAN"
-        Me.colFATHARKDVORAN.Name = "colFATHARKDVORAN"
-        Me.colFATHARKDVORAN.Visible = True
-        Me.colFATHARKDVORAN.VisibleIndex = 5
-        Me.colFATHARKDVORAN.Width = 60
+        Me.colKDVORAN.Caption = "KDV %"
+        Me.colKDVORAN.FieldName = "KDVORAN"
+        Me.colKDVORAN.Name = "colKDVORAN"
+        Me.colKDVORAN.Visible = True
+        Me.colKDVORAN.VisibleIndex = 5
+        Me.colKDVORAN.Width = 60
         '
-        'colFATHARTUTAR
+        'colTUTAR
         '
-        Me.colFATHARTUTAR.Caption = "Tutar"
-        Me.colFATHARTUTAR.FieldName = "FATHARTUTAR"
-        Me.colFATHARTUTAR.Name = "colFATHARTUTAR"
-        Me.colFATHARTUTAR.Visible = True
-        Me.colFATHARTUTAR.VisibleIndex = 6
-        Me.colFATHARTUTAR.Width = 100
+        Me.colTUTAR.Caption = "Tutar"
+        Me.colTUTAR.FieldName = "TUTAR"
+        Me.colTUTAR.Name = "colTUTAR"
+        Me.colTUTAR.Visible = True
+        Me.colTUTAR.VisibleIndex = 6
+        Me.colTUTAR.Width = 100
         '
         'PanelControl2
         '
@@ -269,7 +269,7 @@ Partial Class FrmFatura
         Me.lblToplam.Location = New System.Drawing.Point(12, 11)
         Me.lblToplam.Name = "lblToplam"
         '
-        'FrmFatura
+        'FrmFisAktar
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -278,10 +278,9 @@ Partial Class FrmFatura
         Me.Controls.Add(Me.PanelControl2)
         Me.Controls.Add(Me.PanelControl1)
         Me.Controls.Add(Me.barDockControlTop)
-        Me.Name = "FrmFatura"
+        Me.Name = "FrmFisAktar"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "Fatura Aktarımı"
-        Me.PanelControl1.ResumeLayout(False)
+                Me.PanelControl1.ResumeLayout(False)
         Me.PanelControl1.PerformLayout()
         Me.PanelControl2.ResumeLayout(False)
         Me.PanelControl2.PerformLayout()
@@ -291,38 +290,38 @@ Partial Class FrmFatura
 
     End Sub
 
-    Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
-    Friend WithEvents Bar2 As DevExpress.XtraBars.Bar
-    Friend WithEvents btnKaydet As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents btnVazgec As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
-    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
-    Friend WithEvents lblFisTip As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents dtTarih As DevExpress.XtraEditors.DateEdit
-    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents txtEvrakNo As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents txtVkn As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents txtUnvan As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents txtAdres1 As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents txtAdres2 As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents txtAdres3 As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents txtEttn As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
-    Friend WithEvents GridViewHar As DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents colFATHARSTKKOD As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents colFATHARSTKCINS As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents colFATHARMIKTAR As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents colFATHARBIRIM As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents colFATHARFIYAT As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents colFATHARKDVORAN As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents colFATHARTUTAR As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
-    Friend WithEvents lblToplam As DevExpress.XtraEditors.LabelControl
+    Protected Friend WithEvents BarManager1 As DevExpress.XtraBars.BarManager
+    Protected Friend WithEvents Bar2 As DevExpress.XtraBars.Bar
+    Protected Friend WithEvents btnKaydet As DevExpress.XtraBars.BarButtonItem
+    Protected Friend WithEvents btnVazgec As DevExpress.XtraBars.BarButtonItem
+    Protected Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Protected Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Protected Friend WithEvents lblFisTip As DevExpress.XtraEditors.LabelControl
+    Protected Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Protected Friend WithEvents dtTarih As DevExpress.XtraEditors.DateEdit
+    Protected Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Protected Friend WithEvents txtEvrakNo As DevExpress.XtraEditors.TextEdit
+    Protected Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Protected Friend WithEvents txtVkn As DevExpress.XtraEditors.TextEdit
+    Protected Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
+    Protected Friend WithEvents txtUnvan As DevExpress.XtraEditors.TextEdit
+    Protected Friend WithEvents LabelControl5 As DevExpress.XtraEditors.LabelControl
+    Protected Friend WithEvents txtAdres1 As DevExpress.XtraEditors.TextEdit
+    Protected Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Protected Friend WithEvents txtAdres2 As DevExpress.XtraEditors.TextEdit
+    Protected Friend WithEvents LabelControl7 As DevExpress.XtraEditors.LabelControl
+    Protected Friend WithEvents txtAdres3 As DevExpress.XtraEditors.TextEdit
+    Protected Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Protected Friend WithEvents txtEttn As DevExpress.XtraEditors.TextEdit
+    Protected Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
+    Protected Friend WithEvents GridViewHar As DevExpress.XtraGrid.Views.Grid.GridView
+    Protected Friend WithEvents colSTKKOD As DevExpress.XtraGrid.Columns.GridColumn
+    Protected Friend WithEvents colSTKCINS As DevExpress.XtraGrid.Columns.GridColumn
+    Protected Friend WithEvents colMIKTAR As DevExpress.XtraGrid.Columns.GridColumn
+    Protected Friend WithEvents colBIRIM As DevExpress.XtraGrid.Columns.GridColumn
+    Protected Friend WithEvents colFIYAT As DevExpress.XtraGrid.Columns.GridColumn
+    Protected Friend WithEvents colKDVORAN As DevExpress.XtraGrid.Columns.GridColumn
+    Protected Friend WithEvents colTUTAR As DevExpress.XtraGrid.Columns.GridColumn
+    Protected Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Protected Friend WithEvents lblToplam As DevExpress.XtraEditors.LabelControl
 End Class
