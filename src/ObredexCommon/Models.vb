@@ -13,6 +13,8 @@ Namespace Obredex.Data.Eta.Models.ModelFaturaGrup
         Public Property FATFISOZKOD3 As String = ""
         Public Property FATFISMALTOP As Decimal
         Public Property FATFISKDVTUTARI As Decimal
+        Public Property FATFISKDVMATRAHI As Decimal
+        Public Property FATFISGENINDTOP As Decimal
         Public Property FATFISGENTOPLAM As Decimal
         Public Property FATFISDOVKOD As String = ""
         Public Property FATFISONAYKOD As String = ""

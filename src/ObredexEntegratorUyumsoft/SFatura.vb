@@ -34,7 +34,8 @@ Public Class SFatura
             .FATFISACIKLAMA1 = f.DocumentId, .FATFISEVRAKNO1 = f.InvoiceId, .FATFISTAR = f.ExecutionDate,
             .FATFISVERHESNO = f.TargetTcknVkn, .FATFISCARUNVAN = f.TargetTitle,
             .FATFISOZKOD3 = If(f.Type = "EARSIVFATURA", "E-Arşiv", f.Type), .FATFISONAYKOD = f.StatusText, .FATFISONAYNOT = f.Message,
-            .FATFISMALTOP = f.TaxExclusiveAmount, .FATFISKDVTUTARI = f.TaxTotal, .FATFISGENTOPLAM = f.PayableAmount, .FATFISDOVKOD = f.DocumentCurrencyCode}).ToList
+            .FATFISMALTOP = f.TaxExclusiveAmount, .FATFISKDVTUTARI = f.TaxTotal, .FATFISGENTOPLAM = f.PayableAmount, .FATFISDOVKOD = f.DocumentCurrencyCode,
+            .FATFISKDVMATRAHI = f.TaxableAmount, .FATFISGENINDTOP = f.AllowanceTotalAmount}).ToList
     End Function
 #End Region
 

@@ -16,7 +16,7 @@ Namespace Entegrator
         Public Ettn, No, Profil, Tur, Yon, ParaBirimi As String
         Public Tarih As Date
         Public GondericiVkn, GondericiUnvan, GondericiEtiket, GondericiAdres, AliciVkn, AliciUnvan, AliciEtiket, AliciAdres As String
-        Public MalToplam, KdvToplam, GenelToplam As Decimal
+        Public MalToplam, KdvToplam, GenelToplam, KdvMatrah, IndirimToplam As Decimal
         Public Satirlar As New List(Of Satir)
         Public Xml As Byte()
         Public Durum As String
@@ -108,6 +108,9 @@ Namespace Entegrator
                 b.MalToplam = Sayi(kok, "LegalMonetaryTotal", "LineExtensionAmount")
                 b.KdvToplam = Sayi(kok, "TaxTotal", "TaxAmount")
                 b.GenelToplam = Sayi(kok, "LegalMonetaryTotal", "PayableAmount")
+                ' KDV base: the document's KDV (0015) subtotals; allowances: 0 where there are none.
+                b.KdvMatrah = Alt(kok, "TaxTotal").Elements.Where(Function(x) x.Name.LocalName = "TaxSubtotal" AndAlso Yazi(x, "TaxCategory", "TaxScheme", "TaxTypeCode") = "0015").Sum(Function(x) Sayi(x, "TaxableAmount"))
+                b.IndirimToplam = Sayi(kok, "LegalMonetaryTotal", "AllowanceTotalAmount")
             Else
                 ' A despatch carries no totals: they come from its lines.
                 b.MalToplam = b.Satirlar.Sum(Function(x) x.Tutar)

@@ -48,7 +48,7 @@ Namespace ObredexEntegratorUyumsoft.SFaturaUyumsoft
     Public Class InvoiceListItem
         Public InvoiceId, DocumentId, TargetTcknVkn, TargetTitle, Type, StatusText, Message, DocumentCurrencyCode As String
         Public Property ExecutionDate As Date
-        Public TaxExclusiveAmount, TaxTotal, PayableAmount As Decimal
+        Public TaxExclusiveAmount, TaxTotal, PayableAmount, TaxableAmount, AllowanceTotalAmount As Decimal
     End Class
     Public Class InvoiceListResponse
         Inherits Response
@@ -126,7 +126,8 @@ Namespace ObredexEntegratorUyumsoft.SFaturaUyumsoft
                 .InvoiceId = b.No, .DocumentId = b.Ettn, .ExecutionDate = b.Tarih, .Type = b.Profil,
                 .TargetTcknVkn = If(kutu = "Giden", b.AliciVkn, b.GondericiVkn), .TargetTitle = If(kutu = "Giden", b.AliciUnvan, b.GondericiUnvan),
                 .StatusText = Yazi(Kod(b)), .Message = b.YanitNot,
-                .TaxExclusiveAmount = b.MalToplam, .TaxTotal = b.KdvToplam, .PayableAmount = b.GenelToplam, .DocumentCurrencyCode = b.ParaBirimi}).ToArray}
+                .TaxExclusiveAmount = b.MalToplam, .TaxTotal = b.KdvToplam, .PayableAmount = b.GenelToplam, .DocumentCurrencyCode = b.ParaBirimi,
+                .TaxableAmount = b.KdvMatrah, .AllowanceTotalAmount = b.IndirimToplam}).ToArray}
         End Function
 #End Region
 

@@ -78,14 +78,17 @@ Public Class UyumsoftFaturaTests
                Listele(g)
                Dim v = g.GridViewFatList
                Dim r = Satir(g, C301)
-               Assert.Equal(("VLX2026000000012", "11111111110", "AHMET YILMAZ", "E-Arşiv", #12/4/2026#),
-                            (v.GetRowCellValue(r, "FATFISEVRAKNO1"), v.GetRowCellValue(r, "FATFISVERHESNO"), v.GetRowCellValue(r, "FATFISCARUNVAN"), v.GetRowCellValue(r, "FATFISOZKOD3"), v.GetRowCellValue(r, "FATFISTAR")))
+               Assert.Equal(("VLX2026000000012", "11111111110", "AHMET YILMAZ", "E-Arşiv", #12/4/2026#, 360D, 0D),
+                            (v.GetRowCellValue(r, "FATFISEVRAKNO1"), v.GetRowCellValue(r, "FATFISVERHESNO"), v.GetRowCellValue(r, "FATFISCARUNVAN"), v.GetRowCellValue(r, "FATFISOZKOD3"), v.GetRowCellValue(r, "FATFISTAR"),
+                             v.GetRowCellValue(r, "FATFISKDVMATRAHI"), v.GetRowCellValue(r, "FATFISGENINDTOP")))
                Assert.NotEqual("E-Arşiv", v.GetRowCellValue(Satir(g, C302), "FATFISOZKOD3"))
                Dim a = Fatura(Yon.Gelen)
                a.UserFiltre1.radioDurum.EditValue = 7
                Listele(a)
-               Assert.Equal(("1111111111", "Onaylandı", "Fatura kabul edildi."),
-                            (a.GridViewFatList.GetRowCellValue(0, "FATFISVERHESNO"), a.GridViewFatList.GetRowCellValue(0, "FATFISONAYKOD"), a.GridViewFatList.GetRowCellValue(0, "FATFISONAYNOT")))
+               ' 104: KDV matrahı 735,00 (belgenin KDV alt toplamı), iskonto 15,00.
+               Assert.Equal(("1111111111", "Onaylandı", "Fatura kabul edildi.", 735D, 15D),
+                            (a.GridViewFatList.GetRowCellValue(0, "FATFISVERHESNO"), a.GridViewFatList.GetRowCellValue(0, "FATFISONAYKOD"), a.GridViewFatList.GetRowCellValue(0, "FATFISONAYNOT"),
+                             a.GridViewFatList.GetRowCellValue(0, "FATFISKDVMATRAHI"), a.GridViewFatList.GetRowCellValue(0, "FATFISGENINDTOP")))
            End Sub)
     End Sub
 
