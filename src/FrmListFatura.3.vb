@@ -23,8 +23,11 @@ Partial Public Class FrmListFatura
 
             ' Each provider has its own grid. EDM results go to GridControl1silme and
             ' GridViewFaturaListesi, Uyumsoft results to GridControl1 and GridViewFatList. Every
-            ' action below reads from the grid that matches its provider.
+            ' action below reads from the grid that matches its provider. Under EDM its grid takes
+            ' the place of the Uyumsoft grid on screen.
             If ObredexCommon.Islemler.EntegratorType = ObredexCommon.Obredex.Enums.EnumsEntegrator.Edm Then
+                GridControl1silme.Dock = DockStyle.Fill
+                GridControl1silme.BringToFront()
                 If Yon = Enums.Yon.Gelen Then
                     UserFiltre1.radioDurum.Properties.Items.Clear()
                     UserFiltre1.radioDurum.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(0, "Temel"))
@@ -188,7 +191,7 @@ Partial Public Class FrmListFatura
             UserFiltre1.txtBitTar.EditValue = Nothing
             UserFiltre1.txtTc.Text = ""
             UserFiltre1.txtEvrakNo.Text = ""
-            GridControl1.DataSource = ""
+            If ObredexCommon.Islemler.EntegratorType = EnumsEntegrator.Edm Then GridControl1silme.DataSource = "" Else GridControl1.DataSource = ""
             UserFiltre1.txtUnvan.Text = ""
             UserFiltre1.chkArsiv.Checked = False
             ' Tümü is added last in all three status lists, so choosing the last item resets the
@@ -203,9 +206,9 @@ Partial Public Class FrmListFatura
 #Region " EXPORT "
     Private Sub btnDisaVer_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDisaVer.ItemClick
         Try
-            ' Export always uses the Uyumsoft grid, and its title starts with the direction's enum
-            ' name.
-            Dim Frm As New FrmExport(GridViewFatList, Yon.ToString & " Fatura Listesi")
+            ' Export uses the grid of the integrator in use, and its title starts with the
+            ' direction's enum name.
+            Dim Frm As New FrmExport(If(ObredexCommon.Islemler.EntegratorType = EnumsEntegrator.Edm, GridViewFaturaListesi, GridViewFatList), Yon.ToString & " Fatura Listesi")
             Frm.ShowDialog()
         Catch ex As Exception
             Msg.Hata(ex)

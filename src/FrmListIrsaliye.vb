@@ -3,8 +3,8 @@ Imports ObredexIrsaliyeForms
 Imports ObredexStokForms
 ''' <summary>
 ''' Lists e-dispatch notes for one direction. EDM results fill GridControl2/GridViewIrsaliyeListesi,
-''' and Uyumsoft results fill GridControl1/GridViewIrsList. Each action below works on only one of
-''' the two grids.
+''' and Uyumsoft results fill GridControl1/GridViewIrsList. Clearing and export work on the grid of
+''' the integrator in use; each other action works on only one of the two grids.
 ''' </summary>
 Public Class FrmListIrsaliye
     Dim Msg As New ObredexCommon.Obredex.Editors.Messages(ObredexCommon.Islemler.ApplicationName)
@@ -70,6 +70,9 @@ Public Class FrmListIrsaliye
             ' Status choices depend on intermediary and direction. For any other intermediary
             ' type, the designer's items stay.
             If ObredexCommon.Islemler.EntegratorType = ObredexCommon.Obredex.Enums.EnumsEntegrator.Edm Then
+                ' The EDM grid takes the place of the Uyumsoft grid on screen.
+                GridControl2.Dock = DockStyle.Fill
+                GridControl2.BringToFront()
                 If Yon = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Gelen Then
                     UserFiltre1.radioDurum.Properties.Items.Clear()
                     UserFiltre1.radioDurum.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(0, "Yanıt Bekleyen"))
@@ -203,8 +206,8 @@ Public Class FrmListIrsaliye
 
             GridViewIrsaliyeListesi.Focus()
             Dim Doldur As New ObredexEntegratorEDM.SIrsaliye
-            ' EDM results go to GridControl2. Export, archive and transfer read GridViewIrsList
-            ' instead.
+            ' EDM results go to GridControl2, which export and clearing also use. Archive and
+            ' transfer read GridViewIrsList instead.
             GridControl2.DataSource = Doldur.DoldurIrsaliyeModel(UserFiltre1.txtBasTar.EditValue, UserFiltre1.txtBitTar.EditValue, Yon,
                                                             UserFiltre1.txtEvrakNo.Text.Trim, UserFiltre1.txtTc.Text.Trim, UserFiltre1.txtUnvan.Text.Trim, "", "Y", ObredexEntegratorEDM.SIrsaliyeEDM.DESPATCH_CONTENT_TYPE.Updateable, DurumKodu)
 
@@ -249,8 +252,7 @@ Public Class FrmListIrsaliye
             UserFiltre1.txtBitTar.EditValue = Nothing
             UserFiltre1.txtTc.Text = ""
             UserFiltre1.txtEvrakNo.Text = ""
-            ' Only the Uyumsoft grid is cleared; GridControl2 keeps its rows.
-            GridControl1.DataSource = ""
+            If ObredexCommon.Islemler.EntegratorType = ObredexCommon.Obredex.Enums.EnumsEntegrator.Edm Then GridControl2.DataSource = "" Else GridControl1.DataSource = ""
             ' Count - 1 selects the last item. Every list built in Load ends with "Tümü", so this
             ' resets to all statuses. With no items it gives -1.
             UserFiltre1.radioDurum.SelectedIndex = UserFiltre1.radioDurum.Properties.Items.Count - 1
@@ -263,8 +265,8 @@ Public Class FrmListIrsaliye
     Private Sub btnDisaVer_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDisaVer.ItemClick
         Try
             ' The title comes from the enum name, e.g. Yon.Gelen gives "Gelen İrsaliye Listesi".
-            ' Only GridViewIrsList is exported.
-            Dim expor As New ObredexForms.FrmExport(GridViewIrsList, Yon.ToString() & " İrsaliye Listesi")
+            ' The grid of the integrator in use is exported.
+            Dim expor As New ObredexForms.FrmExport(If(ObredexCommon.Islemler.EntegratorType = ObredexCommon.Obredex.Enums.EnumsEntegrator.Edm, GridViewIrsaliyeListesi, GridViewIrsList), Yon.ToString() & " İrsaliye Listesi")
             expor.ShowDialog()
         Catch ex As Exception
             Msg.Hata(ex)

@@ -26,6 +26,11 @@ Public Class FrmListKullanici
             _SaveRestore.EventObject(GridViewKullaniciList, Name)
             _GridListKulList.ListeAyar(50, True)
             _GridKullaniciList.ListeAyar(50, True)
+            ' Under integrator 1 its grid takes the place of GridControl2 on screen.
+            If Islemler.EntegratorType = 1 Then
+                GridControl1.Dock = DockStyle.Fill
+                GridControl1.BringToFront()
+            End If
         Catch ex As Exception
         End Try
     End Sub
@@ -86,14 +91,14 @@ Public Class FrmListKullanici
         Try
             txtKulTcVkn.Text = ""
             txtKulUnvan.Text = ""
-            GridControl1.DataSource = ""
+            If Islemler.EntegratorType = 1 Then GridControl1.DataSource = "" Else GridControl2.DataSource = ""
         Catch
         End Try
     End Sub
     Private Sub btnDisaVer_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDisaVer.ItemClick
         Try
             ' The export title follows the enum name, for example "Irsaliye Kullanıcı Listesi".
-            Dim _FrmDisaVer As New ObredexForms.FrmExport(GridViewKulList, FisTipi.ToString.Trim & " Kullanıcı Listesi")
+            Dim _FrmDisaVer As New ObredexForms.FrmExport(If(Islemler.EntegratorType = 1, GridViewKulList, GridViewKullaniciList), FisTipi.ToString.Trim & " Kullanıcı Listesi")
             _FrmDisaVer.ShowDialog()
         Catch ex As Exception
         End Try

@@ -94,7 +94,7 @@ Public Class EdmTests
     End Sub
 
     <Fact>
-    Public Sub TemizleSuzgecleriTumuneDondurur()
+    Public Sub TemizleSuzgecleriTumuneDondurur_DisaVerVeTemizleEkrandakiIzgarada()
         UI(Sub()
                Dim f = Fatura(Yon.Gelen)
                f.UserFiltre1.txtBasTar.EditValue = #12/9/2026#
@@ -108,6 +108,11 @@ Public Class EdmTests
                Assert.Equal("", f.UserFiltre1.txtTc.Text & f.UserFiltre1.txtUnvan.Text & f.UserFiltre1.txtEvrakNo.Text)
                Assert.Equal(8, f.UserFiltre1.radioDurum.SelectedIndex)
                Assert.Equal("101,102,103,104", Listele(f))
+               ' EDM ızgarası Uyumsoft ızgarasının yerinde görünür; Dışa Ver ve Temizle onun üzerinde.
+               Assert.Same(f.GridControl1silme, Ekranda(f))
+               DisaVer(f.btnDisaVer, f.GridViewFaturaListesi, "FATFISETTN")
+               f.btnTemizle.PerformClick()
+               Assert.Equal(0, f.GridViewFaturaListesi.DataRowCount)
            End Sub)
     End Sub
 #End Region
@@ -234,6 +239,8 @@ Public Class EdmTests
                g.UserFiltre1.txtEvrakNo.Text = "KBL"
                g.btnListele.PerformClick()
                Assert.Equal("202", Sonlar(g.GridViewIrsaliyeListesi, "IRSFISETTN"))
+               Assert.Same(g.GridControl2, Ekranda(g))
+               DisaVer(g.btnDisaVer, g.GridViewIrsaliyeListesi, "IRSFISETTN")
                Dim sayfalar As New List(Of Integer)
                Yap(Sub()
                        g.GridViewIrsaliyeListesi.FocusedRowHandle = 0
@@ -241,6 +248,8 @@ Public Class EdmTests
                    End Sub, Sayfa(sayfalar))
                Assert.Single(sayfalar)
                Assert.True(sayfalar(0) >= 1)
+               g.btnTemizle.PerformClick()
+               Assert.Equal(0, g.GridViewIrsaliyeListesi.DataRowCount)
            End Sub)
     End Sub
 
@@ -259,6 +268,7 @@ Public Class EdmTests
                Dim k As New FrmListKullanici(FisTipi.Fatura)
                k.Show()
                k.btnListele.PerformClick()
+               Assert.Same(k.GridControl1, Ekranda(k))
                ' Kayıt ve etiket tarihleri sütunlarına bağlanır.
                For Each alan In {"KULEIRSKAYITTAR", "KULETIKETOLUSTURMATAR"}
                    Assert.NotNull(k.GridViewKulList.Columns(alan))

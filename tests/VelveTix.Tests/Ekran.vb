@@ -134,6 +134,40 @@ Public Module Ekran
         Return l
     End Function
 
+    ''' <summary>
+    ''' Answers FrmExport: writes the path into txtDosya, then presses Kaydet (later, so that the
+    ''' message box that follows is answered on the timer's next step).
+    ''' </summary>
+    Public Function Disari(yol As String) As Func(Of Form, Boolean)
+        Return Function(f)
+                   If f.Name <> "FrmExport" Then Return False
+                   Tum(f).First(Function(c) c.Name = "txtDosya").Text = yol
+                   f.BeginInvoke(Sub() Dugme(f, "Kaydet"))
+                   Return True
+               End Function
+    End Function
+
+    ''' <summary>
+    ''' Dışa Ver into liste.csv of the mailbox folder; checks that the file holds one line per row
+    ''' of the grid, each with the row's value of the field. Returns the texts of the windows answered.
+    ''' </summary>
+    Public Function DisaVer(dugme As DevExpress.XtraBars.BarButtonItem, g As DevExpress.XtraGrid.Views.Grid.GridView, alan As String) As List(Of String)
+        Dim yol = IO.Path.Combine(Posta, "liste.csv")
+        Dim mesajlar = Yap(Sub() dugme.PerformClick(), Disari(yol), Tamam)
+        Dim satirlar = IO.File.ReadAllLines(yol).Skip(1).ToArray
+        Assert.NotEqual(0, g.DataRowCount)
+        Assert.Equal(g.DataRowCount, satirlar.Length)
+        For i = 0 To g.DataRowCount - 1
+            Assert.Contains(CStr(g.GetRowCellValue(i, alan)), satirlar(i).Split(";"c))
+        Next
+        Return mesajlar
+    End Function
+
+    ''' <summary>The control a user sees in the middle of the form's lower half.</summary>
+    Public Function Ekranda(f As Form) As Control
+        Return f.GetChildAtPoint(New Point(f.ClientSize.Width \ 2, f.ClientSize.Height * 3 \ 4))
+    End Function
+
     Public Function Acik(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T).LastOrDefault
     End Function

@@ -253,8 +253,10 @@ Public Class UyumsoftIrsaliyeTests
                Assert.Equal({"2222222222", "KABLO DÜNYASI ELEKTRİK LTD. ŞTİ.", "urn:mail:defaultpk@kablodunyasi.com.tr", "urn:mail:defaultgb@kablodunyasi.com.tr", "True"},
                             {"KULVKN", "KULUNVAN", "KULALICIURN", "KULGONDERICIURN", "KULFLAG"}.Select(Function(a) CStr(g.GetRowCellValue(0, a))))
                Assert.Equal(#1/20/2020#, g.GetRowCellValue(0, "KULILKKAYITTAR"))
+               Assert.Same(k.GridControl2, Ekranda(k))
+               DisaVer(k.btnDisaVer, g, "KULVKN")
                k.btnTemizle.PerformClick()
-               Assert.Equal("", k.txtKulTcVkn.Text)
+               Assert.Equal(("", 0), (k.txtKulTcVkn.Text, g.DataRowCount))
                k.btnListele.PerformClick()
                Assert.Equal(4, g.DataRowCount)
            End Sub)
