@@ -4,6 +4,7 @@
 set -uo pipefail
 cd "$(dirname "$0")"
 dotnet build VelveTix.sln -v q -nologo || exit 1
+cp src/App.config src/bin/Debug/VelveTix.exe.config
 [ $# -gt 0 ] && sed -i -E "s/(key=\"EntegratorType\" value=\")[^\"]*/\1$1/" src/bin/Debug/VelveTix.exe.config
 dotnet stubs/SqlServer/bin/Debug/SqlServer.dll 14333 src/bin/Debug/velvetix.db &
 sql=$!
