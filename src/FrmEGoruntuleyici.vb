@@ -118,10 +118,12 @@ Public Class FrmEGoruntuleyici
                             End If
                             ' The temp file is named after the document's own ID. A second
                             ' document with the same ID overwrites it, since WriteAllBytes
-                            ' replaces an existing file.
-                            Dim _dosyaAdi As String = System.IO.Path.GetTempPath() + MDL1.Value.DespatchAdvice.ID.Value.ToString() + ".pdf"
-                            System.IO.File.WriteAllBytes(_dosyaAdi, str)
-                            UserObredexPreview1.MyShow(_dosyaAdi)
+                            ' replaces an existing file. With no PDF nothing is written or shown.
+                            If str IsNot Nothing Then
+                                Dim _dosyaAdi As String = System.IO.Path.GetTempPath() + MDL1.Value.DespatchAdvice.ID.Value.ToString() + ".pdf"
+                                System.IO.File.WriteAllBytes(_dosyaAdi, str)
+                                UserObredexPreview1.MyShow(_dosyaAdi)
+                            End If
                     End Select
 
                 Case BelgeType.EFatura
@@ -141,9 +143,9 @@ Public Class FrmEGoruntuleyici
 
                                 Dim DocumentList As ObredexEntegratorUyumsoft.SFaturaUyumsoft.InvoiceDataResponse = fFaturaUyumsoft.kullanici.GetInboxInvoicePdf(UUID)
                                 ' Invoice responses carry a single Data array, while despatch
-                                ' responses carry a list of Items. This check reads Data directly,
-                                ' so Value itself has to be present.
-                                If DocumentList.Value.Data IsNot Nothing Then
+                                ' responses carry a list of Items. A response with no Value has
+                                ' no Data either.
+                                If DocumentList.Value IsNot Nothing AndAlso DocumentList.Value.Data IsNot Nothing Then
                                     str = DocumentList.Value.Data
                                 Else
                                     Msg.Mesaj("PDF bulunamadı ...", True)
@@ -152,16 +154,18 @@ Public Class FrmEGoruntuleyici
                                 MDL1 = fFaturaUyumsoft.kullanici.GetOutboxInvoice(UUID)
 
                                 Dim DocumentList As ObredexEntegratorUyumsoft.SFaturaUyumsoft.InvoiceDataResponse = fFaturaUyumsoft.kullanici.GetOutboxInvoicePdf(UUID)
-                                If DocumentList.Value.Data IsNot Nothing Then
+                                If DocumentList.Value IsNot Nothing AndAlso DocumentList.Value.Data IsNot Nothing Then
                                     str = DocumentList.Value.Data
                                 Else
                                     Msg.Mesaj("PDF bulunamadı ...", True)
                                 End If
 
                             End If
-                            Dim _dosyaAdi As String = System.IO.Path.GetTempPath() + MDL1.Value.Invoice.ID.Value.ToString() + ".pdf"
-                            System.IO.File.WriteAllBytes(_dosyaAdi, str)
-                            UserObredexPreview1.MyShow(_dosyaAdi)
+                            If str IsNot Nothing Then
+                                Dim _dosyaAdi As String = System.IO.Path.GetTempPath() + MDL1.Value.Invoice.ID.Value.ToString() + ".pdf"
+                                System.IO.File.WriteAllBytes(_dosyaAdi, str)
+                                UserObredexPreview1.MyShow(_dosyaAdi)
+                            End If
                     End Select
             End Select
         Catch ex As Exception

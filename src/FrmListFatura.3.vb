@@ -362,6 +362,7 @@ Partial Public Class FrmListFatura
                 End If
             End If
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 #End Region
@@ -379,6 +380,7 @@ Partial Public Class FrmListFatura
                 Msg.Mesaj("Kalan Kontor Miktarınız : " & kalankontor, False)
             End If
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 #End Region
@@ -406,6 +408,7 @@ Partial Public Class FrmListFatura
                 zipS.Show()
             End If
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 #End Region
@@ -463,6 +466,7 @@ Partial Public Class FrmListFatura
             Else : Msg.Mesaj(resCount & " Adet Fatura İptal Edildi ...", False)
             End If
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 

@@ -94,6 +94,7 @@ Partial Public Class FrmListFatura
             ' reports.
             FaturaGetirUyumsoft()
         Catch ex As Exception
+            Msg.Hata(ex)
 
         End Try
 

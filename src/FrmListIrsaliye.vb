@@ -383,7 +383,7 @@ Public Class FrmListIrsaliye
             Dim IrsaliyeGoruntuleyici As New FrmEGoruntuleyici(FrmEGoruntuleyici.EntegratorType.Edm, FrmEGoruntuleyici.BelgeType.EIrsaliye, ETTN, Yon)
             IrsaliyeGoruntuleyici.ShowDialog()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -399,7 +399,7 @@ Public Class FrmListIrsaliye
                 IrsaliyeGoruntuleyici.Show()
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -445,7 +445,7 @@ Public Class FrmListIrsaliye
 
             IrsaliyeGetirUyumsoft()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -491,7 +491,7 @@ Public Class FrmListIrsaliye
 
             IrsaliyeGetirUyumsoft()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 

@@ -10,6 +10,7 @@ Imports ObredexEntegratorEDM.SFatura
 ''' </summary>
 Public Class FrmListKullanici
     Dim FisTipi As FisTipi
+    Dim Msg As New Messages(Islemler.ApplicationName)
 #Region "ÖNYÜKLEME"
     Public Sub New(ByVal _FisTipi As FisTipi)
         InitializeComponent()
@@ -45,7 +46,7 @@ Public Class FrmListKullanici
     ''' <summary>
     ''' Integrator 1 fills GridControl1 and integrator 2 fills GridControl2. Any other integrator
     ''' type or document kind leaves both grids as they were. An exception from a service is
-    ''' swallowed, so the previous result stays on screen.
+    ''' reported, and the previous result stays on screen.
     ''' </summary>
     Private Sub btnListele_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnListele.ItemClick
         Try
@@ -79,6 +80,7 @@ Public Class FrmListKullanici
                 End If
             End If
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
     Private Sub btnTemizle_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnTemizle.ItemClick

@@ -56,7 +56,7 @@ Partial Class FrmStokEslestirme
         'GroupControl1
         '
         Me.GroupControl1.Controls.Add(Me.GridControl1)
-        Me.GroupControl1.Cursor = System.Windows.Forms.Cursors.No
+        Me.GroupControl1.Cursor = System.Windows.Forms.Cursors.Default
         Me.GroupControl1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.GroupControl1.Location = New System.Drawing.Point(0, 24)
         Me.GroupControl1.Name = "GroupControl1"

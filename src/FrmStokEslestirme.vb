@@ -134,7 +134,7 @@ Public Class FrmStokEslestirme
             Dim sayac As Integer = 0
             If FisTipi = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.FisTipi.Irsaliye Then
 
-                ' Grid row i holds document line i. Yeni provides rows 0 to 50.
+                ' Grid row i holds document line i. Yeni provides a row for every line.
                 For i As Integer = 0 To IrsFis.IRSHAREKET.Count - 1
                     ' Setting STKKOD raises CellValueChanged with Yanbekle True, so Yantopla
                     ' looks up this supplier code as one of our own stock codes. It fills
@@ -236,7 +236,7 @@ Public Class FrmStokEslestirme
                 End If
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -274,8 +274,9 @@ Public Class FrmStokEslestirme
             GridControl1.DataSource = ""
             GridControl1.DataSource = Dt
 
-            ' 0 To 50 is inclusive, so this adds 51 blank rows.
-            For k As Integer = 0 To 50
+            ' 0 To 50 is inclusive, so this adds 51 blank rows, or one row per document line when
+            ' the document has more lines.
+            For k As Integer = 0 To Math.Max(50, If(FisTipi = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.FisTipi.Irsaliye, IrsFis.IRSHAREKET.Count, FatFis.FATHAREKET.Count) - 1)
                 GridViewStokEslesme.AddNewRow()
             Next
 
@@ -283,6 +284,7 @@ Public Class FrmStokEslestirme
 
             bekle = False
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -389,16 +391,18 @@ Public Class FrmStokEslestirme
                             StkCinsi = Dr("STKCINSI")
 
                             ' The reader and connection are closed before writing to the grid.
-                            ' The write raises CellValueChanged again, and that nested
-                            ' Yantopla call closes and reopens this same shared connection.
+                            ' Yanbekle False keeps the write from re-entering Yantopla, which
+                            ' would search the found code again as text.
                             Dr.Close()
                             If Baglan.State = ConnectionState.Open Then
                                 Baglan.Close()
                             End If
 
 
+                            Yanbekle = False
                             GridViewStokEslesme.SetRowCellValue(e.RowHandle, "FATHARSTKKOD", StkKod)
                             GridViewStokEslesme.SetRowCellValue(e.RowHandle, "FATHARSTKCINS", StkCinsi)
+                            Yanbekle = True
 
                         Else
                             Dr.Close()
@@ -411,11 +415,11 @@ Public Class FrmStokEslestirme
                         FrmList.txtAra.Text = GridViewStokEslesme.GetRowCellValue(e.RowHandle, "FATHARSTKKOD")
 
                         If FrmList.ShowDialog = DialogResult.OK Then
-
+                            Yanbekle = False
                             GridViewStokEslesme.SetRowCellValue(e.RowHandle, "FATHARSTKKOD", FrmList.Result.Item(0).StkKod)
 
                             GridViewStokEslesme.SetRowCellValue(e.RowHandle, "FATHARSTKCINS", FrmList.Result.Item(0).StkCinsi1)
-
+                            Yanbekle = True
                         End If
                     End If
 
@@ -445,8 +449,10 @@ Public Class FrmStokEslestirme
                             End If
 
 
+                            Yanbekle = False
                             GridViewStokEslesme.SetRowCellValue(e.RowHandle, "IRSHARSTKKOD", StkKod)
                             GridViewStokEslesme.SetRowCellValue(e.RowHandle, "IRSHARSTKCINS", StkCinsi)
+                            Yanbekle = True
 
                         Else
                             Dr.Close()
@@ -459,23 +465,24 @@ Public Class FrmStokEslestirme
                         FrmList.txtAra.Text = GridViewStokEslesme.GetRowCellValue(e.RowHandle, "IRSHARSTKKOD")
 
                         If FrmList.ShowDialog = DialogResult.OK Then
-
+                            Yanbekle = False
                             GridViewStokEslesme.SetRowCellValue(e.RowHandle, "IRSHARSTKKOD", FrmList.Result.Item(0).StkKod)
 
                             GridViewStokEslesme.SetRowCellValue(e.RowHandle, "IRSHARSTKCINS", FrmList.Result.Item(0).StkCinsi1)
-
+                            Yanbekle = True
                         End If
                     End If
 
             End Select
 
 
-            ' Closes the connection left open by the STKKOD case, or reopened by a nested
-            ' call.
+            ' Closes the connection left open by the STKKOD case, or by a search that
+            ' opened the stock list.
             If Baglan.State = ConnectionState.Open Then
                 Baglan.Close()
             End If
         Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -494,7 +501,7 @@ Public Class FrmStokEslestirme
 
     Private Sub Form1_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Try
-
+            Baglan.Close()
         Catch ex As Exception
 
         End Try
@@ -639,13 +646,13 @@ Public Class FrmStokEslestirme
                 End If
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
     ''' <summary>
     ''' Enter in an own-code column runs the same search as Yantopla on the focused row. Errors
-    ''' here are reported through Msg.Hata instead of being ignored.
+    ''' here are reported through Msg.Hata, as in Yantopla.
     ''' </summary>
     Private Sub GridControl1_EditorKeyDown(sender As Object, e As KeyEventArgs) Handles GridControl1.EditorKeyDown
         Try
@@ -686,8 +693,10 @@ Public Class FrmStokEslestirme
                             End If
 
 
+                            Yanbekle = False
                             GridViewStokEslesme.SetFocusedRowCellValue("IRSHARSTKKOD", StkKod)
                             GridViewStokEslesme.SetFocusedRowCellValue("IRSHARSTKCINS", StkCinsi)
+                            Yanbekle = True
                         Else
                             Dr.Close()
                             If Baglan.State = ConnectionState.Open Then
@@ -699,11 +708,11 @@ Public Class FrmStokEslestirme
                         FrmList.txtAra.Text = GridViewStokEslesme.GetFocusedRowCellValue("IRSHARSTKKOD")
 
                         If FrmList.ShowDialog = DialogResult.OK Then
-
+                            Yanbekle = False
                             GridViewStokEslesme.SetFocusedRowCellValue("IRSHARSTKKOD", FrmList.Result.Item(0).StkKod)
 
                             GridViewStokEslesme.SetFocusedRowCellValue("IRSHARSTKCINS", FrmList.Result.Item(0).StkCinsi1)
-
+                            Yanbekle = True
                         End If
                     End If
                 ElseIf GridViewStokEslesme.FocusedColumn.FieldName = "FATHARSTKKOD" Then
@@ -740,8 +749,10 @@ Public Class FrmStokEslestirme
                             End If
 
 
+                            Yanbekle = False
                             GridViewStokEslesme.SetFocusedRowCellValue("FATHARSTKKOD", StkKod)
                             GridViewStokEslesme.SetFocusedRowCellValue("FATHARSTKCINS", StkCinsi)
+                            Yanbekle = True
                         Else
                             Dr.Close()
                             If Baglan.State = ConnectionState.Open Then
@@ -753,11 +764,11 @@ Public Class FrmStokEslestirme
                         FrmList.txtAra.Text = GridViewStokEslesme.GetFocusedRowCellValue("FATHARSTKKOD")
 
                         If FrmList.ShowDialog = DialogResult.OK Then
-
+                            Yanbekle = False
                             GridViewStokEslesme.SetFocusedRowCellValue("FATHARSTKKOD", FrmList.Result.Item(0).StkKod)
 
                             GridViewStokEslesme.SetFocusedRowCellValue("FATHARSTKCINS", FrmList.Result.Item(0).StkCinsi1)
-
+                            Yanbekle = True
                         End If
                     End If
                 End If

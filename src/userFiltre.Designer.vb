@@ -121,7 +121,7 @@ Partial Class userFiltre
         Me.txtUnvan.EnterMoveNextControl = True
         Me.txtUnvan.Location = New System.Drawing.Point(486, 14)
         Me.txtUnvan.Name = "txtUnvan"
-        Me.txtUnvan.Properties.MaxLength = 11
+        Me.txtUnvan.Properties.MaxLength = 0
         Me.txtUnvan.Size = New System.Drawing.Size(159, 20)
         Me.txtUnvan.TabIndex = 4
         '

@@ -263,6 +263,76 @@ Public Class AktarimTests
                Assert.True(Entegrator.Posta.Bul(I202).Arsiv)
            End Sub)
     End Sub
+
+    <Fact>
+    Public Sub EllidenCokSatirliBelgeninSonSatiriDaEslestirilir()
+        UI(Sub()
+               ' 102'nin ilk satırı (STK003) 50 kez yinelenir: TDR-999 52. satır olur.
+               Dim yol = IO.Path.Combine(Posta, "Gelen", F102 & ".xml")
+               Dim x = XDocument.Load(yol)
+               Dim ilk = x.Root.Elements.First(Function(s) s.Name.LocalName = "InvoiceLine")
+               For i = 1 To 50
+                   ilk.AddAfterSelf(New XElement(ilk))
+               Next
+               x.Save(yol)
+               Assert.Equal({"Stoklar Eşleştirilemedi Lütfen Stokları Eşleştiriniz ..."}, FaturaAktar(F102, Iptal))
+               Dim g = Acik(Of FrmStokEslestirme)().GridViewStokEslesme
+               Assert.Equal("STK003|STK003|KABLO 3X1.5", Eslesme(g, 50, "FAT"))
+               Assert.Equal("TDR-999||", Eslesme(g, 51, "FAT"))
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BulunanYaDaSecilenKodYenidenAranmaz()
+        UI(Sub()
+               ' STK0081 ile "STK008" iki kartta geçer: bulunan ya da seçilen STK008 yeniden aranırsa liste açılır.
+               Sorgu("INSERT INTO STKKART (STKKOD,STKCINSI,STKBIRIM) VALUES (@p0,@p1,@p2)", "STK0081", "RULMAN 6205", "ADET")
+               Try
+                   FaturaAktar(F102, Tamam)
+                   IrsaliyeAktar(I202, Tamam)
+                   For Each t In {"FAT", "IRS"}
+                       Dim g = Application.OpenForms.OfType(Of FrmStokEslestirme).First(Function(e) e.GridViewStokEslesme.Columns(t & "HARSTKKOD") IsNot Nothing).GridViewStokEslesme
+                       Assert.Empty(Yap(Sub() g.SetRowCellValue(1, t & "HARSTKKOD", "6204")))
+                       Assert.Equal("TDR-999|STK008|RULMAN 6204", Eslesme(g, 1, t))
+                       Assert.Single(Yap(Sub() g.SetRowCellValue(1, t & "HARSTKKOD", "rulman"), Stok("STK008")))
+                       Assert.Equal("TDR-999|STK008|RULMAN 6204", Eslesme(g, 1, t))
+                   Next
+               Finally
+                   Sorgu("DELETE FROM STKKART WHERE STKKOD=@p0", "STK0081")
+               End Try
+           End Sub)
+    End Sub
+#End Region
+
+#Region " Arşiv hatası "
+    ''' <summary>Fiş tipini seçerken entegratör servisini bozar: kayıttan sonraki arşiv çağrısı hata verir.</summary>
+    Private Function BozupFatTip(no As Integer, hata As List(Of String)) As Func(Of Form, Boolean)
+        Return Function(f)
+                   hata.Add(ServisHatasi(F101))
+                   Return FatTip(no)(f)
+               End Function
+    End Function
+
+    <Fact>
+    Public Sub KendiligindenAktarimdaArsivHatasiGosterilir()
+        UI(Sub()
+               Dim hata As New List(Of String)
+               Dim m = FaturaAktar(F101, BozupFatTip(2, hata), FatKaydet, Tamam)
+               Assert.Equal(hata(0), m.ElementAtOrDefault(2))
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EslestirilenAktarimdaArsivHatasiGosterilir()
+        UI(Sub()
+               FaturaAktar(F102, Tamam)
+               Dim e = Acik(Of FrmStokEslestirme)()
+               Assert.Empty(Yap(Sub() e.GridViewStokEslesme.SetRowCellValue(1, "FATHARSTKKOD", "rulman")))
+               Dim hata As New List(Of String)
+               Dim m = Yap(Sub() e.btnAktar.PerformClick(), BozupFatTip(1, hata), FatKaydet, Tamam)
+               Assert.Equal(hata(0), m.ElementAtOrDefault(2))
+           End Sub)
+    End Sub
 #End Region
 
 End Class

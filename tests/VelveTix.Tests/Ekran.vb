@@ -168,6 +168,15 @@ Public Module Ekran
         Return f.GetChildAtPoint(New Point(f.ClientSize.Width \ 2, f.ClientSize.Height * 3 \ 4))
     End Function
 
+    ''' <summary>
+    ''' Breaks the integrator's state file, so that its calls on documents fail from now on; returns
+    ''' the error those calls give.
+    ''' </summary>
+    Public Function ServisHatasi(ettn As String) As String
+        IO.File.WriteAllText(IO.Path.Combine(Posta, "durum.xml"), "")
+        Return Assert.ThrowsAny(Of Exception)(Sub() Entegrator.Posta.Bul(ettn)).Message
+    End Function
+
     Public Function Acik(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T).LastOrDefault
     End Function

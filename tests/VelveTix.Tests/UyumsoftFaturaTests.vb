@@ -196,6 +196,9 @@ Public Class UyumsoftFaturaTests
                Assert.Equal("Iptal", Durum(C301))
                Dim m = Yap(Sub() f.btnEArsivIptal.PerformClick(), Tamam, Tamam)
                Assert.Equal({"Fatura zaten iptal edilmiş" & vbCrLf & "Fatura No : VLX2026000000012", "Lütfen Fatura Seçiniz ..."}, m)
+               ' Servis hata verirse hata gösterilir.
+               Dim hata = ServisHatasi(C301)
+               Assert.Equal({hata}, Yap(Sub() f.btnEArsivIptal.PerformClick(), Tamam))
            End Sub)
     End Sub
 
@@ -248,6 +251,10 @@ Public Class UyumsoftFaturaTests
                Assert.Equal({"1 Adet Fatura Arşivlendi ..."}, Yap(Sub() g.btnArsivle.PerformClick(), Tamam))
                Assert.True(Entegrator.Posta.Bul(C303).Arsiv)
                Assert.Equal("301,302", Sonlar(g.GridViewFatList))
+               ' Servis hata verirse hata gösterilir.
+               Sec(g, C302)
+               Dim hata = ServisHatasi(C302)
+               Assert.Equal({hata}, Yap(Sub() g.btnArsivle.PerformClick(), Tamam))
            End Sub)
     End Sub
 

@@ -232,6 +232,28 @@ Public Class UyumsoftIrsaliyeTests
                Next
            End Sub)
     End Sub
+
+    <Fact>
+    Public Sub PdfiBulunamayanBelgedeGoruntuleyiciYineAcilir()
+        UI(Sub()
+               ' Belge listelendikten sonra kutudan kalkar: "PDF bulunamadı" denir, görüntüleyici açılır.
+               Dim f = Irsaliye(Yon.Gelen)
+               Listele(f)
+               Sec(f.GridViewIrsList, E201)
+               IO.File.Delete(IO.Path.Combine(Posta, "Gelen", E201 & ".xml"))
+               Assert.Equal({"PDF bulunamadı ..."}, Yap(Sub() f.secIrsaliyeGoruntule.RaiseButtonClick(New ButtonPressedEventArgs(f.secIrsaliyeGoruntule.Buttons(0))), Tamam))
+               Assert.NotNull(Acik(Of FrmEGoruntuleyici)())
+               Acik(Of FrmEGoruntuleyici)().Close()
+
+               Dim l As New FrmListFatura(Yon.Gelen)
+               l.Show()
+               Assert.Empty(Yap(Sub() l.btnListele.PerformClick()))
+               l.GridViewFatList.FocusedRowHandle = 0
+               IO.File.Delete(IO.Path.Combine(Posta, "Gelen", CStr(l.GridViewFatList.GetRowCellValue(0, "FATFISACIKLAMA1")) & ".xml"))
+               Assert.Equal({"PDF bulunamadı ..."}, Yap(Sub() l.secFaturaGoruntule.RaiseButtonClick(New ButtonPressedEventArgs(l.secFaturaGoruntule.Buttons(0))), Tamam))
+               Assert.NotNull(Acik(Of FrmEGoruntuleyici)())
+           End Sub)
+    End Sub
 #End Region
 
 #Region " Kullanıcılar "
