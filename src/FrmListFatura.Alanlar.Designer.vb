@@ -11,7 +11,7 @@ Partial Class FrmListFatura
     Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
     Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
     Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
-    Friend WithEvents GridControl1silme As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridControl2 As DevExpress.XtraGrid.GridControl
     Friend WithEvents GridViewFaturaListesi As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents btnListele As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnTemizle As DevExpress.XtraBars.BarButtonItem

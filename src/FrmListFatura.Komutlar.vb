@@ -21,13 +21,13 @@ Partial Public Class FrmListFatura
             GridViewFaturaListesi.OptionsBehavior.Editable = True
             GridViewFatList.OptionsBehavior.Editable = True
 
-            ' Each provider has its own grid. EDM results go to GridControl1silme and
+            ' Each provider has its own grid. EDM results go to GridControl2 and
             ' GridViewFaturaListesi, Uyumsoft results to GridControl1 and GridViewFatList. Every
             ' action below reads from the grid that matches its provider. Under EDM its grid takes
             ' the place of the Uyumsoft grid on screen.
             If ObredexCommon.Islemler.EntegratorType = ObredexCommon.Obredex.Enums.EnumsEntegrator.Edm Then
-                GridControl1silme.Dock = DockStyle.Fill
-                GridControl1silme.BringToFront()
+                GridControl2.Dock = DockStyle.Fill
+                GridControl2.BringToFront()
                 If Yon = Enums.Yon.Gelen Then
                     UserFiltre1.radioDurum.Properties.Items.Clear()
                     UserFiltre1.radioDurum.Properties.Items.Add(New DevExpress.XtraEditors.Controls.RadioGroupItem(0, "Temel"))
@@ -157,7 +157,7 @@ Partial Public Class FrmListFatura
             End Select
             GridViewFaturaListesi.Focus()
             Dim edmFatura As New SFatura
-            GridControl1silme.DataSource = edmFatura.DoldurFaturaModel(UserFiltre1.txtBasTar.EditValue, UserFiltre1.txtBitTar.EditValue, Yon, UserFiltre1.txtEvrakNo.Text.Trim, UserFiltre1.txtTc.Text.Trim, UserFiltre1.txtUnvan.Text.Trim, "", "Y", INVOICE_CONTENT_TYPE.XML, DurumKodu)
+            GridControl2.DataSource = edmFatura.DoldurFaturaModel(UserFiltre1.txtBasTar.EditValue, UserFiltre1.txtBitTar.EditValue, Yon, UserFiltre1.txtEvrakNo.Text.Trim, UserFiltre1.txtTc.Text.Trim, UserFiltre1.txtUnvan.Text.Trim, "", "Y", INVOICE_CONTENT_TYPE.XML, DurumKodu)
         Catch ex As Exception
             Msg.Hata(ex)
         End Try
@@ -191,7 +191,7 @@ Partial Public Class FrmListFatura
             UserFiltre1.txtBitTar.EditValue = Nothing
             UserFiltre1.txtTc.Text = ""
             UserFiltre1.txtEvrakNo.Text = ""
-            If ObredexCommon.Islemler.EntegratorType = EnumsEntegrator.Edm Then GridControl1silme.DataSource = "" Else GridControl1.DataSource = ""
+            If ObredexCommon.Islemler.EntegratorType = EnumsEntegrator.Edm Then GridControl2.DataSource = "" Else GridControl1.DataSource = ""
             UserFiltre1.txtUnvan.Text = ""
             UserFiltre1.chkArsiv.Checked = False
             ' Tümü is added last in all three status lists, so choosing the last item resets the

@@ -46,7 +46,7 @@ Partial Class FrmListFatura
         Me.BarButtonItem2 = New DevExpress.XtraBars.BarButtonItem()
         Me.BarButtonItem3 = New DevExpress.XtraBars.BarButtonItem()
         Me.BarButtonItem4 = New DevExpress.XtraBars.BarButtonItem()
-        Me.GridControl1silme = New DevExpress.XtraGrid.GridControl()
+        Me.GridControl2 = New DevExpress.XtraGrid.GridControl()
         Me.GridViewFaturaListesi = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.GridColumn45 = New DevExpress.XtraGrid.Columns.GridColumn()
         Me.secGoruntule = New DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit()
@@ -143,7 +143,7 @@ Partial Class FrmListFatura
         Me.PopupMenu1 = New DevExpress.XtraBars.PopupMenu(Me.components)
         Me.GroupControl1 = New DevExpress.XtraEditors.GroupControl()
         CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GridControl1silme, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridControl2, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GridViewFaturaListesi, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.secGoruntule, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -363,21 +363,21 @@ Partial Class FrmListFatura
         Me.BarButtonItem4.ImageOptions.LargeImage = My.Resources.Resources.close_32x326
         Me.BarButtonItem4.Name = "BarButtonItem4"
         '
-        'GridControl1silme
+        'GridControl2
         '
-        Me.GridControl1silme.Location = New System.Drawing.Point(74, 416)
-        Me.GridControl1silme.MainView = Me.GridViewFaturaListesi
-        Me.GridControl1silme.MenuManager = Me.BarManager1
-        Me.GridControl1silme.Name = "GridControl1silme"
-        Me.GridControl1silme.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.secGoruntule})
-        Me.GridControl1silme.Size = New System.Drawing.Size(1012, 190)
-        Me.GridControl1silme.TabIndex = 5
-        Me.GridControl1silme.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridViewFaturaListesi})
+        Me.GridControl2.Location = New System.Drawing.Point(74, 416)
+        Me.GridControl2.MainView = Me.GridViewFaturaListesi
+        Me.GridControl2.MenuManager = Me.BarManager1
+        Me.GridControl2.Name = "GridControl2"
+        Me.GridControl2.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.secGoruntule})
+        Me.GridControl2.Size = New System.Drawing.Size(1012, 190)
+        Me.GridControl2.TabIndex = 5
+        Me.GridControl2.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridViewFaturaListesi})
         '
         'GridViewFaturaListesi
         '
         Me.GridViewFaturaListesi.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn45, Me.GridColumn1, Me.GridColumn3, Me.GridColumn2, Me.GridColumn4, Me.GridColumn5, Me.GridColumn6, Me.GridColumn7, Me.GridColumn8, Me.GridColumn9, Me.GridColumn11, Me.GridColumn10, Me.GridColumn12, Me.GridColumn13, Me.GridColumn14, Me.GridColumn15, Me.GridColumn16, Me.GridColumn17, Me.GridColumn18, Me.GridColumn19, Me.GridColumn20, Me.GridColumn21, Me.GridColumn22, Me.GridColumn23, Me.GridColumn24, Me.GridColumn25, Me.GridColumn26, Me.GridColumn27, Me.GridColumn41, Me.GridColumn40, Me.GridColumn39, Me.GridColumn38, Me.GridColumn37, Me.GridColumn36, Me.GridColumn35, Me.GridColumn34, Me.GridColumn33, Me.GridColumn44, Me.GridColumn43, Me.GridColumn42, Me.GridColumn28, Me.GridColumn29, Me.GridColumn30, Me.GridColumn31, Me.GridColumn32})
-        Me.GridViewFaturaListesi.GridControl = Me.GridControl1silme
+        Me.GridViewFaturaListesi.GridControl = Me.GridControl2
         Me.GridViewFaturaListesi.Name = "GridViewFaturaListesi"
         Me.GridViewFaturaListesi.OptionsBehavior.AllowFixedGroups = DevExpress.Utils.DefaultBoolean.[True]
         Me.GridViewFaturaListesi.OptionsSelection.MultiSelect = True
@@ -1311,7 +1311,7 @@ Partial Class FrmListFatura
         Me.ClientSize = New System.Drawing.Size(1098, 618)
         Me.Controls.Add(Me.GroupControl1)
         Me.Controls.Add(Me.UserFiltre1)
-        Me.Controls.Add(Me.GridControl1silme)
+        Me.Controls.Add(Me.GridControl2)
         Me.Controls.Add(Me.barDockControlLeft)
         Me.Controls.Add(Me.barDockControlRight)
         Me.Controls.Add(Me.barDockControlBottom)
@@ -1320,7 +1320,7 @@ Partial Class FrmListFatura
         Me.Name = "FrmListFatura"
         Me.Text = "Fatura Listesi"
         CType(Me.BarManager1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GridControl1silme, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridControl2, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GridViewFaturaListesi, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.secGoruntule, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()

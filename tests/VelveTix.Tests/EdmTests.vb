@@ -109,7 +109,7 @@ Public Class EdmTests
                Assert.Equal(8, f.UserFiltre1.radioDurum.SelectedIndex)
                Assert.Equal("101,102,103,104", Listele(f))
                ' EDM ızgarası Uyumsoft ızgarasının yerinde görünür; Dışa Ver ve Temizle onun üzerinde.
-               Assert.Same(f.GridControl1silme, Ekranda(f))
+               Assert.Same(f.GridControl2, Ekranda(f))
                DisaVer(f.btnDisaVer, f.GridViewFaturaListesi, "FATFISETTN")
                f.btnTemizle.PerformClick()
                Assert.Equal(0, f.GridViewFaturaListesi.DataRowCount)
