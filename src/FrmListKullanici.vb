@@ -27,8 +27,8 @@ Public Class FrmListKullanici
             _SaveRestore.EventObject(GridViewKullaniciList, Name)
             _GridListKulList.ListeAyar(50, True)
             _GridKullaniciList.ListeAyar(50, True)
-            ' Under integrator 1 its grid takes the place of GridControl2 on screen.
-            If Islemler.EntegratorType = 1 Then
+            ' Under EDM its grid takes the place of GridControl2 on screen.
+            If Islemler.EntegratorType = ObredexCommon.Obredex.Enums.EnumsEntegrator.Edm Then
                 GridControl1.Dock = DockStyle.Fill
                 GridControl1.BringToFront()
             End If
@@ -44,24 +44,24 @@ Public Class FrmListKullanici
         End Try
     End Sub
     ''' <summary>
-    ''' Integrator 1 fills GridControl1 and integrator 2 fills GridControl2. Any other integrator
+    ''' EDM fills GridControl1 and Uyumsoft fills GridControl2. Any other integrator
     ''' type or document kind leaves both grids as they were. An exception from a service is
     ''' reported, and the previous result stays on screen.
     ''' </summary>
     Private Sub btnListele_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnListele.ItemClick
         Try
             GridViewKulList.Focus()
-            If Islemler.EntegratorType = 1 Then
+            If Islemler.EntegratorType = ObredexCommon.Obredex.Enums.EnumsEntegrator.Edm Then
                 If FisTipi = FisTipi.Irsaliye Then
                     Dim _Eirsaliye As New ObredexEntegratorEDM.SIrsaliye
                     ' Both trimmed texts are passed. txtKulUnvan is hidden, so its text is
                     ' normally empty.
                     GridControl1.DataSource = _Eirsaliye.DoldurKulListIrsaliye(txtKulTcVkn.Text.Trim, txtKulUnvan.Text.Trim)
                 ElseIf FisTipi = FisTipi.Fatura Then
-                    Dim _Eirsaliye As New ObredexEntegratorEDM.SFatura
-                    GridControl1.DataSource = _Eirsaliye.DoldurKulListFatura(txtKulTcVkn.Text.Trim, txtKulUnvan.Text.Trim)
+                    Dim _Efatura As New ObredexEntegratorEDM.SFatura
+                    GridControl1.DataSource = _Efatura.DoldurKulListFatura(txtKulTcVkn.Text.Trim, txtKulUnvan.Text.Trim)
                 End If
-            ElseIf Islemler.EntegratorType = 2 Then
+            ElseIf Islemler.EntegratorType = ObredexCommon.Obredex.Enums.EnumsEntegrator.Uyumsoft Then
                 If FisTipi = FisTipi.Irsaliye Then
                     Dim _IrsaliyeUyumsoft As New ObredexEntegratorUyumsoft.SIrsaliye
                     ' An empty TC/VKN fetches the full user list instead of one user.
@@ -93,14 +93,14 @@ Public Class FrmListKullanici
         Try
             txtKulTcVkn.Text = ""
             txtKulUnvan.Text = ""
-            If Islemler.EntegratorType = 1 Then GridControl1.DataSource = "" Else GridControl2.DataSource = ""
+            If Islemler.EntegratorType = ObredexCommon.Obredex.Enums.EnumsEntegrator.Edm Then GridControl1.DataSource = "" Else GridControl2.DataSource = ""
         Catch
         End Try
     End Sub
     Private Sub btnDisaVer_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDisaVer.ItemClick
         Try
             ' The export title follows the enum name, for example "Irsaliye Kullanıcı Listesi".
-            Dim _FrmDisaVer As New ObredexForms.FrmExport(If(Islemler.EntegratorType = 1, GridViewKulList, GridViewKullaniciList), FisTipi.ToString.Trim & " Kullanıcı Listesi")
+            Dim _FrmDisaVer As New ObredexForms.FrmExport(If(Islemler.EntegratorType = ObredexCommon.Obredex.Enums.EnumsEntegrator.Edm, GridViewKulList, GridViewKullaniciList), FisTipi.ToString.Trim & " Kullanıcı Listesi")
             _FrmDisaVer.ShowDialog()
         Catch ex As Exception
         End Try
