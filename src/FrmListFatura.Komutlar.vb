@@ -418,11 +418,11 @@ Partial Public Class FrmListFatura
         Try
             ' The custom menu replaces the grid's own menu only over a row cell. Clicks elsewhere
             ' keep the default menu.
-            If DirectCast(e, DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs).HitInfo.HitTest = DevExpress.XtraGrid.Views.Grid.ViewInfo.GridHitTest.RowCell Then
-                DirectCast(e, DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs).Allow = False
+            If e.HitInfo.HitTest = DevExpress.XtraGrid.Views.Grid.ViewInfo.GridHitTest.RowCell Then
+                e.Allow = False
                 ' The menu is placed by turning the grid-relative click point into screen
                 ' coordinates.
-                PopupMenu1.ShowPopup(GridControl1.PointToScreen(DirectCast(e, DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs).Point))
+                PopupMenu1.ShowPopup(GridControl1.PointToScreen(e.Point))
             End If
 
         Catch ex As Exception

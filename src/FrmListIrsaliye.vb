@@ -339,7 +339,7 @@ Public Class FrmListIrsaliye
                     For i As Integer = 0 To GridViewIrsaliyeListesi.DataRowCount - 1
                         If GridViewIrsaliyeListesi.IsRowSelected(i) Then
                             ETTN = GridViewIrsaliyeListesi.GetRowCellValue(i, "IRSFISETTN")
-                            base64 = CType(GridViewIrsaliyeListesi.GetRowCellValue(i, "XML"), ObredexEntegratorEDM.SIrsaliyeEDM.base64Binary)
+                            base64 = GridViewIrsaliyeListesi.GetRowCellValue(i, "XML")
                             ' Rows without an ETTN are skipped silently. A success message appears
                             ' once per row sent.
                             If ETTN <> "" Then
@@ -428,9 +428,9 @@ Public Class FrmListIrsaliye
                 Dim FocusRows As Integer() = GridViewIrsList.GetSelectedRows() ' handle of all the selected rows
 
                 For Each FocusRow As Integer In FocusRows
-                    ' CType of a null cell gives Nothing. VB compares Nothing equal to "", so rows
+                    ' A null cell gives Nothing. VB compares Nothing equal to "", so rows
                     ' without an ETTN are skipped by the next check.
-                    Dim IrsEtn As String = CType(GridViewIrsList.GetRowCellValue(FocusRow, "IRSFISACIKLAMA1"), String)
+                    Dim IrsEtn As String = GridViewIrsList.GetRowCellValue(FocusRow, "IRSFISACIKLAMA1")
                     If IrsEtn <> "" Then
                         Dim _Irs As New ObredexEntegratorUyumsoft.SIrsaliye
                         Dim Irsaliye As New ObredexCommon.Obredex.Data.Eta.Models.ModelIrsaliyeGrup.IRSFIS
@@ -460,7 +460,7 @@ Public Class FrmListIrsaliye
             If Not GridViewIrsList.FocusedRowHandle < 0 Then
                 Dim FocusRows As Integer() = GridViewIrsList.GetSelectedRows() ' handle of all the selected rows
                 For Each FocusRow As Integer In FocusRows
-                    Dim IrsEtn As String = CType(GridViewIrsList.GetRowCellValue(FocusRow, "IRSFISACIKLAMA1"), String)
+                    Dim IrsEtn As String = GridViewIrsList.GetRowCellValue(FocusRow, "IRSFISACIKLAMA1")
                     If IrsEtn <> "" Then
                         Dim Irsaliye As New ObredexEntegratorUyumsoft.SIrsaliye
                         Dim Arsivle As New ObredexEntegratorUyumsoft.SIrsaliyeUyumsoft.FlagResponse
@@ -473,7 +473,7 @@ Public Class FrmListIrsaliye
                         ' to Else. So the failure counter rises only when Value is False, and each
                         ' failed row gets its own message with the intermediary's text and the
                         ' note number.
-                        If Arsivle.Value Then ArsiveCikan += 1 Else Msg.Mesaj(CType(Arsivle, ObredexEntegratorUyumsoft.SIrsaliyeUyumsoft.Response).Message.ToString & vbNewLine & "Irsaliye No : " & GridViewIrsList.GetRowCellValue(FocusRow, "IRSFISEVRAKNO1"), True) : ArsiveCikmayan += 1
+                        If Arsivle.Value Then ArsiveCikan += 1 Else Msg.Mesaj(Arsivle.Message.ToString & vbNewLine & "Irsaliye No : " & GridViewIrsList.GetRowCellValue(FocusRow, "IRSFISEVRAKNO1"), True) : ArsiveCikmayan += 1
                     End If
                 Next
             End If
