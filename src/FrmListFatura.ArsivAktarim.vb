@@ -58,7 +58,7 @@ Partial Public Class FrmListFatura
                     ' skipped and count as neither success nor failure.
                     If FaturaAciklama <> "" Then
                         Dim FaturaAktarim As New ObredexEntegratorUyumsoft.SFatura
-                        Dim Onay As New ObredexEntegratorUyumsoft.SFaturaUyumsoft.FlagResponse
+                        Dim Onay As ObredexEntegratorUyumsoft.SFaturaUyumsoft.FlagResponse
                         Select Case e.Item.Name
                             Case btnArsivle.Name
                                 Onay = FaturaAktarim.FaturaArsivle(FaturaAciklama, True, Yon, FaturaSeri, FaturaSıra)
@@ -107,7 +107,7 @@ Partial Public Class FrmListFatura
                     Dim FaturaAciklama As String = GridViewFatList.GetRowCellValue(r, "FATFISACIKLAMA1")
                     If FaturaAciklama <> "" Then
                         Dim FaturaAktarim As New ObredexEntegratorUyumsoft.SFatura
-                        Dim FaturaBilgi As New ObredexCommon.Obredex.Data.Eta.Models.ModelFaturaGrup.FATFIS
+                        Dim FaturaBilgi As ObredexCommon.Obredex.Data.Eta.Models.ModelFaturaGrup.FATFIS
                         FaturaBilgi = FaturaAktarim.FaturaHareketList(FaturaAciklama)
                         Dim FrmStokEslestir As New FrmStokEslestirme(FaturaBilgi, FaturaAciklama)
                         ' Show is non-modal, so the loop opens one stock-matching window per

@@ -221,12 +221,11 @@ Partial Public Class FrmListFatura
         Try
             If ObredexCommon.Islemler.EntegratorType = ObredexCommon.Obredex.Enums.EnumsEntegrator.Uyumsoft Then
                 Dim KodXml As String = ""
-                Dim aciklama As String = ""
-                Dim aciklama2 As String() = Nothing
+                Dim aciklama As String() = Nothing
                 Dim aciklamaForm As New FaturaOnayRedAcik
                 Dim resCount As Integer = 0
                 Dim resCount2 As Integer = 0
-                Dim sonuc As New ObredexEntegratorUyumsoft.SFaturaUyumsoft.FlagResponse
+                Dim sonuc As ObredexEntegratorUyumsoft.SFaturaUyumsoft.FlagResponse
 
                 ' This handler serves both buttons and tells them apart by item name.
                 If e.Item.Name = btnOnayla.Name Then
@@ -261,7 +260,7 @@ Partial Public Class FrmListFatura
                         ' Rejecting needs an explanation. Cancelling the dialog or leaving it
                         ' empty exits before any invoice is touched. One explanation is sent for
                         ' every selected row.
-                        If aciklamaForm.Aciklama.ToString() <> "" Then aciklama2 = {aciklamaForm.Aciklama} Else Exit Sub
+                        If aciklamaForm.Aciklama.ToString() <> "" Then aciklama = {aciklamaForm.Aciklama} Else Exit Sub
                     Else : Exit Sub
                     End If
                     Dim SFat As New ObredexEntegratorUyumsoft.SFatura
@@ -270,7 +269,7 @@ Partial Public Class FrmListFatura
                     For Each rowHandle As Integer In selectedRows
                         KodXml = GridViewFatList.GetRowCellValue(rowHandle, "FATFISACIKLAMA1")
                         If KodXml <> "" Then
-                            sonuc = SFat.FaturaReddet(KodXml, aciklama2(0))
+                            sonuc = SFat.FaturaReddet(KodXml, aciklama(0))
                             If sonuc.Value = True Then
                                 resCount = resCount + 1
                             Else
@@ -443,7 +442,7 @@ Partial Public Class FrmListFatura
 
             Dim KodXml As String = ""
             Dim resCount As Integer = 0
-            Dim sonuc As New ObredexEntegratorUyumsoft.SFaturaUyumsoft.FlagResponse
+            Dim sonuc As ObredexEntegratorUyumsoft.SFaturaUyumsoft.FlagResponse
             Dim SFat As New ObredexEntegratorUyumsoft.SFatura
             ' The selection is read again here. It is the same set as the check above, since no
             ' dialog runs between the two loops.

@@ -327,7 +327,6 @@ Public Class FrmListIrsaliye
                 Dim ETTN As String = ""
                 Dim base64 As ObredexEntegratorEDM.SIrsaliyeEDM.base64Binary = Nothing
                 Dim Durum As String = ""
-                Dim oay As New FaturaOnayRedAcik
                 If e.Item.Name = btnOnayla.Name Then
                     Durum = "KABUL"
                 ElseIf e.Item.Name = btnReddet.Name Then
@@ -433,7 +432,7 @@ Public Class FrmListIrsaliye
                     Dim IrsEtn As String = GridViewIrsList.GetRowCellValue(FocusRow, "IRSFISACIKLAMA1")
                     If IrsEtn <> "" Then
                         Dim _Irs As New ObredexEntegratorUyumsoft.SIrsaliye
-                        Dim Irsaliye As New ObredexCommon.Obredex.Data.Eta.Models.ModelIrsaliyeGrup.IRSFIS
+                        Dim Irsaliye As ObredexCommon.Obredex.Data.Eta.Models.ModelIrsaliyeGrup.IRSFIS
                         Irsaliye = _Irs.IrsaliyeHareketList(IrsEtn)
                         Dim EslestirmeForm As New FrmStokEslestirme(Irsaliye, IrsEtn)
                         ' Show is modeless, so the reload after the loop runs before the user
@@ -463,7 +462,7 @@ Public Class FrmListIrsaliye
                     Dim IrsEtn As String = GridViewIrsList.GetRowCellValue(FocusRow, "IRSFISACIKLAMA1")
                     If IrsEtn <> "" Then
                         Dim Irsaliye As New ObredexEntegratorUyumsoft.SIrsaliye
-                        Dim Arsivle As New ObredexEntegratorUyumsoft.SIrsaliyeUyumsoft.FlagResponse
+                        Dim Arsivle As ObredexEntegratorUyumsoft.SIrsaliyeUyumsoft.FlagResponse
                         Select Case e.Item.Name
                             Case btnArsivle.Name : Arsivle = Irsaliye.IrsaliyeArsivle(IrsEtn, True)
                             Case btnArsivdenCikar.Name : Arsivle = Irsaliye.IrsaliyeArsivle(IrsEtn, False)

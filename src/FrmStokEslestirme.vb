@@ -179,7 +179,7 @@ Public Class FrmStokEslestirme
                         Frm.GibToObredex(FisTipNo, IrsFis)
                         If Frm.ShowDialog = DialogResult.OK Then
                             Dim Irs As New SIrsaliye
-                            Dim sonuc As New SIrsaliyeUyumsoft.FlagResponse
+                            Dim sonuc As SIrsaliyeUyumsoft.FlagResponse
                             ' Archiving happens only after the import form returns OK. A false
                             ' Value shows no message.
                             sonuc = Irs.IrsaliyeArsivle(ettn, True)
@@ -223,7 +223,7 @@ Public Class FrmStokEslestirme
                         Frm.GibToObredex(FisTipNo, FatFis)
                         If Frm.ShowDialog = DialogResult.OK Then
                             Dim Fat As New SFatura
-                            Dim sonuc As New SFaturaUyumsoft.FlagResponse
+                            Dim sonuc As SFaturaUyumsoft.FlagResponse
                             ' Invoices are archived with the purchase direction, document
                             ' number and supplier account. Dispatch notes need only the
                             ' identifier.
@@ -590,7 +590,7 @@ Public Class FrmStokEslestirme
                     Frm.GibToObredex(FisTipNo, IrsFis)
                     If Frm.ShowDialog = DialogResult.OK Then
                         Dim Irs As New SIrsaliye
-                        Dim sonuc As New SIrsaliyeUyumsoft.FlagResponse
+                        Dim sonuc As SIrsaliyeUyumsoft.FlagResponse
                         sonuc = Irs.IrsaliyeArsivle(ettn, True)
                         If sonuc.Value Then
                             Msg.Mesaj("İrsaliye Arşivlendi ...", False)
@@ -637,7 +637,7 @@ Public Class FrmStokEslestirme
                     Frm.GibToObredex(FisTipNo, FatFis)
                     If Frm.ShowDialog = DialogResult.OK Then
                         Dim Fat As New SFatura
-                        Dim sonuc As New SFaturaUyumsoft.FlagResponse
+                        Dim sonuc As SFaturaUyumsoft.FlagResponse
                         sonuc = Fat.FaturaArsivle(ettn, True, ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Alis, FatFis.FATFISEVRAKNO1, FatFis.FATFISVERHESNO)
                         If sonuc.Value Then
                             Msg.Mesaj("Fatura Arşivlendi ...", False)
@@ -657,8 +657,6 @@ Public Class FrmStokEslestirme
     Private Sub GridControl1_EditorKeyDown(sender As Object, e As KeyEventArgs) Handles GridControl1.EditorKeyDown
         Try
             If e.KeyCode = Keys.Enter Then
-
-                Dim FieldName As String = GridViewStokEslesme.FocusedColumn.FieldName
 
                 If GridViewStokEslesme.FocusedColumn.FieldName = "IRSHARSTKKOD" Then
                     If Baglan.State = ConnectionState.Open Then
