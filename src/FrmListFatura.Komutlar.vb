@@ -224,7 +224,7 @@ Partial Public Class FrmListFatura
                 Dim aciklama As String() = Nothing
                 Dim aciklamaForm As New FaturaOnayRedAcik
                 Dim resCount As Integer = 0
-                Dim resCount2 As Integer = 0
+                Dim hataCount As Integer = 0
                 Dim sonuc As ObredexEntegratorUyumsoft.SFaturaUyumsoft.FlagResponse
 
                 ' This handler serves both buttons and tells them apart by item name.
@@ -245,11 +245,11 @@ Partial Public Class FrmListFatura
                                 ' Each failed row gets its own message, so a large selection can
                                 ' raise one dialog per failure.
                                 Msg.Mesaj(sonuc.Message.ToString & vbCrLf + "Fatura No : " & GridViewFatList.GetRowCellValue(rowHandle, "FATFISEVRAKNO1"), True)
-                                resCount2 = resCount2 + 1
+                                hataCount = hataCount + 1
                             End If
                         End If
                     Next
-                    If resCount = 0 And resCount2 = 0 Then
+                    If resCount = 0 And hataCount = 0 Then
                         Msg.Mesaj("Lütfen Fatura Seçiniz ...", True)
                         Exit Sub
                     End If
@@ -274,11 +274,11 @@ Partial Public Class FrmListFatura
                                 resCount = resCount + 1
                             Else
                                 Msg.Mesaj(sonuc.Message.ToString & vbCrLf + "Fatura No : " & GridViewFatList.GetRowCellValue(rowHandle, "FATFISEVRAKNO1"), True)
-                                resCount2 = resCount2 + 1
+                                hataCount = hataCount + 1
                             End If
                         End If
                     Next
-                    If resCount = 0 And resCount2 = 0 Then
+                    If resCount = 0 And hataCount = 0 Then
                         Msg.Mesaj("Lütfen Fatura Seçiniz ...", True)
                         Exit Sub
                     End If
@@ -389,8 +389,8 @@ Partial Public Class FrmListFatura
         Try
             ' The EDM viewer is opened with the ETTN column and shown modally.
             Dim Ettn As String = GridViewFaturaListesi.GetFocusedRowCellValue("FATFISETTN").ToString.Trim
-            Dim zip As New FrmEGoruntuleyici(FrmEGoruntuleyici.EntegratorType.Edm, FrmEGoruntuleyici.BelgeType.EFatura, Ettn, Yon)
-            zip.ShowDialog()
+            Dim FaturaGoruntuleyici As New FrmEGoruntuleyici(FrmEGoruntuleyici.EntegratorType.Edm, FrmEGoruntuleyici.BelgeType.EFatura, Ettn, Yon)
+            FaturaGoruntuleyici.ShowDialog()
         Catch ex As Exception
             Msg.Hata(ex)
         End Try
@@ -403,8 +403,8 @@ Partial Public Class FrmListFatura
             ' be open at once.
             Dim Ettn As String = GridViewFatList.GetFocusedRowCellValue("FATFISACIKLAMA1").ToString.Trim
             If Ettn <> "" Then
-                Dim zipS As New FrmEGoruntuleyici(FrmEGoruntuleyici.EntegratorType.Uyumsoft, FrmEGoruntuleyici.BelgeType.EFatura, Ettn, Yon)
-                zipS.Show()
+                Dim FaturaGoruntuleyici As New FrmEGoruntuleyici(FrmEGoruntuleyici.EntegratorType.Uyumsoft, FrmEGoruntuleyici.BelgeType.EFatura, Ettn, Yon)
+                FaturaGoruntuleyici.Show()
             End If
         Catch ex As Exception
             Msg.Hata(ex)

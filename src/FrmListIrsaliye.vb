@@ -319,7 +319,7 @@ Public Class FrmListIrsaliye
     ''' <summary>
     ''' Handles accept and reject. Only EDM sends anything; under Uyumsoft the click does nothing.
     ''' </summary>
-    Private Sub btnYanıtla_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnReddet.ItemClick, btnOnayla.ItemClick
+    Private Sub btnOnaylaReddet_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnReddet.ItemClick, btnOnayla.ItemClick
         Try
             If ObredexCommon.Islemler.EntegratorType = ObredexCommon.Obredex.Enums.EnumsEntegrator.Uyumsoft Then
 
@@ -404,18 +404,18 @@ Public Class FrmListIrsaliye
 
     Private Sub btnYanitKontrol_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYanitKontrol.ItemClick
         If (GridViewIrsList.FocusedRowHandle >= 0) Then
-            Dim FaturaECetlak As String = GridViewIrsList.GetFocusedRowCellValue("IRSFISACIKLAMA1")
+            Dim IrsEtn As String = GridViewIrsList.GetFocusedRowCellValue("IRSFISACIKLAMA1")
             ' The same form as btnYanitla, differing only in the second argument: 1 here, 0 there.
-            Dim faturaKalem As New FrmListIrsaliyeKalem(FaturaECetlak, 1)
-            faturaKalem.Show()
+            Dim irsaliyeKalem As New FrmListIrsaliyeKalem(IrsEtn, 1)
+            irsaliyeKalem.Show()
         End If
     End Sub
 
     Private Sub btnYanitla_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnYanitla.ItemClick
         If (GridViewIrsList.FocusedRowHandle >= 0) Then
-            Dim IrsaliyeECetlak As String = GridViewIrsList.GetFocusedRowCellValue("IRSFISACIKLAMA1")
-            Dim faturaKalem As New FrmListIrsaliyeKalem(IrsaliyeECetlak, 0)
-            faturaKalem.Show()
+            Dim IrsEtn As String = GridViewIrsList.GetFocusedRowCellValue("IRSFISACIKLAMA1")
+            Dim irsaliyeKalem As New FrmListIrsaliyeKalem(IrsEtn, 0)
+            irsaliyeKalem.Show()
         End If
     End Sub
 

@@ -119,7 +119,7 @@ Public Class FrmStokEslestirme
     ''' maps to an own stock code, this screen is skipped and import and archiving follow at
     ''' once. Otherwise the form stays open for manual matching.
     ''' </summary>
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmStokEslestirme_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             Dim Sr As New SaveRestore(LayoutPath, KulKod)
             Sr.EventObject(GridViewStokEslesme, Name)
@@ -429,9 +429,9 @@ Public Class FrmStokEslestirme
                     Com.Parameters.AddWithValue("@Ara", Replace(GridViewStokEslesme.GetRowCellValue(e.RowHandle, "IRSHARSTKKOD").ToUpper.Trim, "*", "%"))
                     Com.CommandText = "select COUNT(*) from  " &
                         SirketName & "..STKKART WITH(NOLOCK) WHERE UPPER(STKKOD) + UPPER(STKCINSI) LIKE '%' + @Ara + '%'"
-                    Dim SayacFatHarStkKod As Integer = Com.ExecuteScalar
+                    Dim SayacIrsHarStkKod As Integer = Com.ExecuteScalar
 
-                    If SayacFatHarStkKod = 1 Then
+                    If SayacIrsHarStkKod = 1 Then
                         Com.CommandText = "select top 1 STKKOD,STKCINSI from  " &
                            SirketName & "..STKKART WITH(NOLOCK) WHERE UPPER(STKKOD) + UPPER(STKCINSI) LIKE '%' + @Ara + '%'"
 
@@ -489,7 +489,7 @@ Public Class FrmStokEslestirme
     ''' <summary>
     ''' Programmatic writes made with Yanbekle False skip every lookup.
     ''' </summary>
-    Private Sub GridView1_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridViewStokEslesme.CellValueChanged
+    Private Sub GridViewStokEslesme_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridViewStokEslesme.CellValueChanged
         Try
             If Yanbekle Then
                 Yantopla(sender, e)
@@ -499,7 +499,7 @@ Public Class FrmStokEslestirme
         End Try
     End Sub
 
-    Private Sub Form1_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub FrmStokEslestirme_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Try
             Baglan.Close()
         Catch ex As Exception
@@ -673,8 +673,8 @@ Public Class FrmStokEslestirme
                     Com.Parameters.AddWithValue("@Ara", Replace(GridViewStokEslesme.GetFocusedRowCellValue("IRSHARSTKKOD").ToUpper.Trim, "*", "%"))
                     Com.CommandText = "select COUNT(*) from  " &
                       SirketName & "..STKKART WITH(NOLOCK) WHERE UPPER(STKKOD) + UPPER(STKCINSI) LIKE '%' + @Ara + '%'"
-                    Dim SayacFatHarStkKod As Integer = Com.ExecuteScalar
-                    If SayacFatHarStkKod = 1 Then
+                    Dim SayacIrsHarStkKod As Integer = Com.ExecuteScalar
+                    If SayacIrsHarStkKod = 1 Then
                         Com.CommandText = "select top 1 STKKOD,STKCINSI from  " &
                                                                      SirketName & "..STKKART WITH(NOLOCK) WHERE UPPER(STKKOD) + UPPER(STKCINSI) LIKE '%' + @Ara + '%'"
 
