@@ -14,7 +14,7 @@ Public Class FrmEGoruntuleyici
     ''' These are the PDF bytes fetched once in the constructor. The Edm PDF save writes them again
     ''' without asking the provider, so nothing else refills them after construction.
     ''' </summary>
-    Dim str As Byte()
+    Dim PdfBytes As Byte()
     ''' <summary>
     ''' This is the provider's key for the document, passed to every fetch and view call.
     ''' </summary>
@@ -78,39 +78,39 @@ Public Class FrmEGoruntuleyici
                             ' call it carries the PDF bytes despite the field name.
                             MDLIrsaliye = fIrsaliye.DoldurIrsaliyeModel(Nothing, Nothing, Yon, "", "", "", UUID, "N", ObredexEntegratorEDM.SIrsaliyeEDM.DESPATCH_CONTENT_TYPE.PDF, "")
                             If MDLIrsaliye.Count > 0 Then
-                                str = MDLIrsaliye(0).XMLSTR
+                                PdfBytes = MDLIrsaliye(0).XMLSTR
                                 ' The temp file is named after the document number, and an earlier
                                 ' file with the same number is overwritten.
                                 Dim _dosyaAdi As String = System.IO.Path.GetTempPath() + "\" + MDLIrsaliye(0).IRSFISEVRAKNO1.ToString() + ".pdf"
-                                System.IO.File.WriteAllBytes(_dosyaAdi, str)
+                                System.IO.File.WriteAllBytes(_dosyaAdi, PdfBytes)
                                 ' The preview is given a path rather than bytes, so the file has
                                 ' to be written before this call.
                                 UserObredexPreview1.MyShow(_dosyaAdi)
                             End If
                         Case EntegratorType.Uyumsoft
-                            Dim MDL1 As ObredexEntegratorUyumsoft.SIrsaliyeUyumsoft.DespatchResponse = Nothing
+                            Dim MDLIrsaliyeUyumsoft As ObredexEntegratorUyumsoft.SIrsaliyeUyumsoft.DespatchResponse = Nothing
 
                             ' Both the despatch record and its PDF come from the same mailbox,
                             ' chosen by direction.
                             If Yon = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Gelen Then
                                 ' The despatch itself is fetched only to take its ID for the temp
                                 ' file name below.
-                                MDL1 = fIrsaliyeUyumsoft.kullanici.GetInboxDespatch(UUID)
+                                MDLIrsaliyeUyumsoft = fIrsaliyeUyumsoft.kullanici.GetInboxDespatch(UUID)
 
                                 Dim DocumentList As ObredexEntegratorUyumsoft.SIrsaliyeUyumsoft.DespatchesDataResponse = fIrsaliyeUyumsoft.kullanici.GetInboxDespatchPdf(UUID)
                                 If DocumentList.Value IsNot Nothing Then
                                     ' Only the first item of the returned list is used as the PDF.
-                                    str = DocumentList.Value.Items(0).Data
+                                    PdfBytes = DocumentList.Value.Items(0).Data
                                 Else
                                     Msg.Mesaj("PDF bulunamadı ...", True)
                                 End If
 
                             ElseIf Yon = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Giden Then
-                                MDL1 = fIrsaliyeUyumsoft.kullanici.GetOutboxDespatch(UUID)
+                                MDLIrsaliyeUyumsoft = fIrsaliyeUyumsoft.kullanici.GetOutboxDespatch(UUID)
 
                                 Dim DocumentList As ObredexEntegratorUyumsoft.SIrsaliyeUyumsoft.DespatchesDataResponse = fIrsaliyeUyumsoft.kullanici.GetOutboxDespatchPdf(UUID)
                                 If DocumentList.Value IsNot Nothing Then
-                                    str = DocumentList.Value.Items(0).Data
+                                    PdfBytes = DocumentList.Value.Items(0).Data
                                 Else
                                     Msg.Mesaj("PDF bulunamadı ...", True)
                                 End If
@@ -119,9 +119,9 @@ Public Class FrmEGoruntuleyici
                             ' The temp file is named after the document's own ID. A second
                             ' document with the same ID overwrites it, since WriteAllBytes
                             ' replaces an existing file. With no PDF nothing is written or shown.
-                            If str IsNot Nothing Then
-                                Dim _dosyaAdi As String = System.IO.Path.GetTempPath() + MDL1.Value.DespatchAdvice.ID.Value.ToString() + ".pdf"
-                                System.IO.File.WriteAllBytes(_dosyaAdi, str)
+                            If PdfBytes IsNot Nothing Then
+                                Dim _dosyaAdi As String = System.IO.Path.GetTempPath() + MDLIrsaliyeUyumsoft.Value.DespatchAdvice.ID.Value.ToString() + ".pdf"
+                                System.IO.File.WriteAllBytes(_dosyaAdi, PdfBytes)
                                 UserObredexPreview1.MyShow(_dosyaAdi)
                             End If
                     End Select
@@ -131,39 +131,39 @@ Public Class FrmEGoruntuleyici
                         Case EntegratorType.Edm
                             MDLFatura = fFatura.DoldurFaturaModel(Nothing, Nothing, Yon, "", "", "", UUID, "N", ObredexEntegratorEDM.SFaturaEDM.INVOICE_CONTENT_TYPE.PDF, "")
                             If MDLFatura.Count > 0 Then
-                                str = MDLFatura(0).XMLSTR
+                                PdfBytes = MDLFatura(0).XMLSTR
                                 Dim _dosyaAdi As String = System.IO.Path.GetTempPath() + "\" + MDLFatura(0).FATFISEVRNO.ToString() + ".pdf"
-                                System.IO.File.WriteAllBytes(_dosyaAdi, str)
+                                System.IO.File.WriteAllBytes(_dosyaAdi, PdfBytes)
                                 UserObredexPreview1.MyShow(_dosyaAdi)
                             End If
                         Case EntegratorType.Uyumsoft
-                            Dim MDL1 As ObredexEntegratorUyumsoft.SFaturaUyumsoft.InvoiceResponse = Nothing
+                            Dim MDLFaturaUyumsoft As ObredexEntegratorUyumsoft.SFaturaUyumsoft.InvoiceResponse = Nothing
                             If Yon = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Gelen Then
-                                MDL1 = fFaturaUyumsoft.kullanici.GetInboxInvoice(UUID)
+                                MDLFaturaUyumsoft = fFaturaUyumsoft.kullanici.GetInboxInvoice(UUID)
 
                                 Dim DocumentList As ObredexEntegratorUyumsoft.SFaturaUyumsoft.InvoiceDataResponse = fFaturaUyumsoft.kullanici.GetInboxInvoicePdf(UUID)
                                 ' Invoice responses carry a single Data array, while despatch
                                 ' responses carry a list of Items. A response with no Value has
                                 ' no Data either.
                                 If DocumentList.Value IsNot Nothing AndAlso DocumentList.Value.Data IsNot Nothing Then
-                                    str = DocumentList.Value.Data
+                                    PdfBytes = DocumentList.Value.Data
                                 Else
                                     Msg.Mesaj("PDF bulunamadı ...", True)
                                 End If
                             ElseIf Yon = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Giden Then
-                                MDL1 = fFaturaUyumsoft.kullanici.GetOutboxInvoice(UUID)
+                                MDLFaturaUyumsoft = fFaturaUyumsoft.kullanici.GetOutboxInvoice(UUID)
 
                                 Dim DocumentList As ObredexEntegratorUyumsoft.SFaturaUyumsoft.InvoiceDataResponse = fFaturaUyumsoft.kullanici.GetOutboxInvoicePdf(UUID)
                                 If DocumentList.Value IsNot Nothing AndAlso DocumentList.Value.Data IsNot Nothing Then
-                                    str = DocumentList.Value.Data
+                                    PdfBytes = DocumentList.Value.Data
                                 Else
                                     Msg.Mesaj("PDF bulunamadı ...", True)
                                 End If
 
                             End If
-                            If str IsNot Nothing Then
-                                Dim _dosyaAdi As String = System.IO.Path.GetTempPath() + MDL1.Value.Invoice.ID.Value.ToString() + ".pdf"
-                                System.IO.File.WriteAllBytes(_dosyaAdi, str)
+                            If PdfBytes IsNot Nothing Then
+                                Dim _dosyaAdi As String = System.IO.Path.GetTempPath() + MDLFaturaUyumsoft.Value.Invoice.ID.Value.ToString() + ".pdf"
+                                System.IO.File.WriteAllBytes(_dosyaAdi, PdfBytes)
                                 UserObredexPreview1.MyShow(_dosyaAdi)
                             End If
                     End Select
@@ -181,8 +181,8 @@ Public Class FrmEGoruntuleyici
     Private Sub btnPdfKaydet_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnPdfKaydet.ItemClick, btnHtmlKaydet.ItemClick, btnXmlKaydet.ItemClick, btnTumunuKaydet.ItemClick
         Try
             Dim saveFileDialog As New SaveFileDialog()
-            Dim MDL1 As ObredexEntegratorUyumsoft.SIrsaliyeUyumsoft.DespatchResponse
-            Dim MDL2 As ObredexEntegratorUyumsoft.SFaturaUyumsoft.InvoiceResponse
+            Dim MDLIrsaliyeUyumsoft As ObredexEntegratorUyumsoft.SIrsaliyeUyumsoft.DespatchResponse
+            Dim MDLFaturaUyumsoft As ObredexEntegratorUyumsoft.SFaturaUyumsoft.InvoiceResponse
             Dim dosyatipi As String = "pdf"
             Dim data As Byte() = Nothing
             ' Buttons are told apart by comparing the clicked item's Name with each field's Name
@@ -202,7 +202,7 @@ Public Class FrmEGoruntuleyici
 
 
                                         destPath = saveFileDialog.FileName & ".pdf"
-                                        File.WriteAllBytes(destPath, str)
+                                        File.WriteAllBytes(destPath, PdfBytes)
                                         ' This replaces the list held by the form. After a
                                         ' save-all it holds the XML result, and the next click
                                         ' takes its default file name from that.
@@ -229,7 +229,7 @@ Public Class FrmEGoruntuleyici
 
 
                                         destPath = saveFileDialog.FileName & ".pdf"
-                                        File.WriteAllBytes(destPath, str)
+                                        File.WriteAllBytes(destPath, PdfBytes)
 
                                         MDLFatura = fFatura.DoldurFaturaModel(Nothing, Nothing, Yon, "", "", "", UUID, "N", ObredexEntegratorEDM.SFaturaEDM.INVOICE_CONTENT_TYPE.HTML, "")
                                         If MDLFatura.Count > 0 Then
@@ -256,21 +256,21 @@ Public Class FrmEGoruntuleyici
                                     Dim DesDocHTML As ObredexEntegratorUyumsoft.SIrsaliyeUyumsoft.DespatchViewResponse
                                     Dim DesDoc As ObredexEntegratorUyumsoft.SIrsaliyeUyumsoft.DespatchesDataResponse
                                     If Yon = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Gelen Then
-                                        MDL1 = fIrsaliyeUyumsoft.kullanici.GetInboxDespatch(UUID)
+                                        MDLIrsaliyeUyumsoft = fIrsaliyeUyumsoft.kullanici.GetInboxDespatch(UUID)
                                         ' The default name is the delivery customer's first party
                                         ' identification, an underscore, then the despatch ID.
                                         ' Party ID 1234567890 with despatch ID ABC000000001 gives
                                         ' 1234567890_ABC000000001. A missing party ID gives
                                         ' _ABC000000001, and PartyIdentification must have at
                                         ' least one entry.
-                                        saveFileDialog.FileName = If(MDL1.Value.DespatchAdvice.DeliveryCustomerParty.Party.PartyIdentification(0).ID.Value Is Nothing, "", MDL1.Value.DespatchAdvice.DeliveryCustomerParty.Party.PartyIdentification(0).ID.Value) & "_" & MDL1.Value.DespatchAdvice.ID.Value.ToString
+                                        saveFileDialog.FileName = If(MDLIrsaliyeUyumsoft.Value.DespatchAdvice.DeliveryCustomerParty.Party.PartyIdentification(0).ID.Value Is Nothing, "", MDLIrsaliyeUyumsoft.Value.DespatchAdvice.DeliveryCustomerParty.Party.PartyIdentification(0).ID.Value) & "_" & MDLIrsaliyeUyumsoft.Value.DespatchAdvice.ID.Value.ToString
                                         If saveFileDialog.ShowDialog() = DialogResult.OK Then
                                             'PDF DOSYASI
                                             DesDocList = fIrsaliyeUyumsoft.kullanici.GetInboxDespatchPdf(UUID)
                                             If DesDocList.Value IsNot Nothing Then
                                                 data = DesDocList.Value.Items(0).Data
                                                 destPath = saveFileDialog.FileName & ".pdf"
-                                                File.WriteAllBytes(destPath, str)
+                                                File.WriteAllBytes(destPath, PdfBytes)
                                             End If
                                             'HTML İÇERİĞİ
                                             DesDocHTML = fIrsaliyeUyumsoft.kullanici.GetInboxDespatchView(UUID)
@@ -295,18 +295,18 @@ Public Class FrmEGoruntuleyici
                                             Msg.Mesaj("Dökümanlar Başarıyla Kaydedildi ...", False)
                                         End If
                                     ElseIf Yon = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Giden Then
-                                        MDL1 = fIrsaliyeUyumsoft.kullanici.GetOutboxDespatch(UUID)
+                                        MDLIrsaliyeUyumsoft = fIrsaliyeUyumsoft.kullanici.GetOutboxDespatch(UUID)
                                         ' Outbound despatches default to the despatch ID alone,
                                         ' while inbound ones and the single-format save get the
                                         ' party ID prefix.
-                                        saveFileDialog.FileName = MDL1.Value.DespatchAdvice.ID.Value.ToString
+                                        saveFileDialog.FileName = MDLIrsaliyeUyumsoft.Value.DespatchAdvice.ID.Value.ToString
                                         If saveFileDialog.ShowDialog() = DialogResult.OK Then
                                             'PDF DOSYASI
                                             DesDocList = fIrsaliyeUyumsoft.kullanici.GetOutboxDespatchPdf(UUID)
                                             If DesDocList.Value IsNot Nothing Then
                                                 data = DesDocList.Value.Items(0).Data
                                                 destPath = saveFileDialog.FileName & ".pdf"
-                                                File.WriteAllBytes(destPath, str)
+                                                File.WriteAllBytes(destPath, PdfBytes)
                                             End If
                                             'HTML İÇERİĞİ
                                             DesDocHTML = fIrsaliyeUyumsoft.kullanici.GetOutboxDespatchView(UUID)
@@ -330,15 +330,15 @@ Public Class FrmEGoruntuleyici
                                     Dim FatDocHTML As ObredexEntegratorUyumsoft.SFaturaUyumsoft.InvoiceViewResponse
                                     Dim destPath As String = ""
                                     If Yon = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Gelen Then
-                                        MDL2 = fFaturaUyumsoft.kullanici.GetInboxInvoice(UUID)
-                                        saveFileDialog.FileName = MDL2.Value.Invoice.ID.Value.ToString
+                                        MDLFaturaUyumsoft = fFaturaUyumsoft.kullanici.GetInboxInvoice(UUID)
+                                        saveFileDialog.FileName = MDLFaturaUyumsoft.Value.Invoice.ID.Value.ToString
                                         If saveFileDialog.ShowDialog() = DialogResult.OK Then
                                             'PDF DOSYASI
                                             FatDocList = fFaturaUyumsoft.kullanici.GetInboxInvoicePdf(UUID)
                                             If FatDocList.Value IsNot Nothing Then
                                                 data = FatDocList.Value.Data
                                                 destPath = saveFileDialog.FileName & ".pdf"
-                                                File.WriteAllBytes(destPath, str)
+                                                File.WriteAllBytes(destPath, PdfBytes)
                                             End If
                                             'HTML İÇERİĞİ
                                             FatDocHTML = fFaturaUyumsoft.kullanici.GetInboxInvoiceView(UUID)
@@ -356,15 +356,15 @@ Public Class FrmEGoruntuleyici
                                             End If
                                         End If
                                     ElseIf Yon = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Giden Then
-                                        MDL2 = fFaturaUyumsoft.kullanici.GetOutboxInvoice(UUID)
-                                        saveFileDialog.FileName = MDL2.Value.Invoice.ID.Value.ToString
+                                        MDLFaturaUyumsoft = fFaturaUyumsoft.kullanici.GetOutboxInvoice(UUID)
+                                        saveFileDialog.FileName = MDLFaturaUyumsoft.Value.Invoice.ID.Value.ToString
                                         If saveFileDialog.ShowDialog() = DialogResult.OK Then
                                             'PDF DOSYASI
                                             FatDocList = fFaturaUyumsoft.kullanici.GetOutboxInvoicePdf(UUID)
                                             If FatDocList.Value IsNot Nothing Then
                                                 data = FatDocList.Value.Data
                                                 destPath = saveFileDialog.FileName & ".pdf"
-                                                File.WriteAllBytes(destPath, str)
+                                                File.WriteAllBytes(destPath, PdfBytes)
                                             End If
                                             'HTML İÇERİĞİ
                                             FatDocHTML = fFaturaUyumsoft.kullanici.GetOutboxInvoiceView(UUID)
@@ -398,7 +398,7 @@ Public Class FrmEGoruntuleyici
                                             dosyatipi = "pdf"
                                             ' This uses the constructor's PDF bytes, so no
                                             ' provider call is made for the Edm PDF.
-                                            data = str
+                                            data = PdfBytes
                                         Case btnXmlKaydet.Name
                                             dosyatipi = "xml"
                                             MDLIrsaliye = fIrsaliye.DoldurIrsaliyeModel(Nothing, Nothing, Yon, "", "", "", UUID, "N", ObredexEntegratorEDM.SIrsaliyeEDM.DESPATCH_CONTENT_TYPE.XML, "")
@@ -417,7 +417,7 @@ Public Class FrmEGoruntuleyici
                                         Case btnPdfKaydet.Name
                                             '####.pdf dosyasını data olarak veriyor
                                             dosyatipi = "pdf"
-                                            data = str
+                                            data = PdfBytes
                                         Case btnHtmlKaydet.Name
                                             '####.html dosyasını data olarak veriyor
                                             dosyatipi = "html"
@@ -468,14 +468,14 @@ Public Class FrmEGoruntuleyici
                                     ' In this path, both directions build the default name with
                                     ' the party ID prefix.
                                     If Yon = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Giden Then
-                                        MDL1 = fIrsaliyeUyumsoft.kullanici.GetOutboxDespatch(UUID)
-                                        saveFileDialog.FileName = If(MDL1.Value.DespatchAdvice.DeliveryCustomerParty.Party.PartyIdentification(0).ID.Value Is Nothing, "", MDL1.Value.DespatchAdvice.DeliveryCustomerParty.Party.PartyIdentification(0).ID.Value) & "_" & MDL1.Value.DespatchAdvice.ID.Value.ToString
+                                        MDLIrsaliyeUyumsoft = fIrsaliyeUyumsoft.kullanici.GetOutboxDespatch(UUID)
+                                        saveFileDialog.FileName = If(MDLIrsaliyeUyumsoft.Value.DespatchAdvice.DeliveryCustomerParty.Party.PartyIdentification(0).ID.Value Is Nothing, "", MDLIrsaliyeUyumsoft.Value.DespatchAdvice.DeliveryCustomerParty.Party.PartyIdentification(0).ID.Value) & "_" & MDLIrsaliyeUyumsoft.Value.DespatchAdvice.ID.Value.ToString
                                     ElseIf Yon = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Gelen Then
-                                        MDL1 = fIrsaliyeUyumsoft.kullanici.GetInboxDespatch(UUID)
-                                        saveFileDialog.FileName = If(MDL1.Value.DespatchAdvice.DeliveryCustomerParty.Party.PartyIdentification(0).ID.Value Is Nothing, "", MDL1.Value.DespatchAdvice.DeliveryCustomerParty.Party.PartyIdentification(0).ID.Value) & "_" & MDL1.Value.DespatchAdvice.ID.Value.ToString
+                                        MDLIrsaliyeUyumsoft = fIrsaliyeUyumsoft.kullanici.GetInboxDespatch(UUID)
+                                        saveFileDialog.FileName = If(MDLIrsaliyeUyumsoft.Value.DespatchAdvice.DeliveryCustomerParty.Party.PartyIdentification(0).ID.Value Is Nothing, "", MDLIrsaliyeUyumsoft.Value.DespatchAdvice.DeliveryCustomerParty.Party.PartyIdentification(0).ID.Value) & "_" & MDLIrsaliyeUyumsoft.Value.DespatchAdvice.ID.Value.ToString
                                     End If
                                     Dim DesDoc As ObredexEntegratorUyumsoft.SIrsaliyeUyumsoft.DespatchesDataResponse
-                                    Dim DesDoc2 As ObredexEntegratorUyumsoft.SIrsaliyeUyumsoft.DespatchViewResponse
+                                    Dim DesDocHTML As ObredexEntegratorUyumsoft.SIrsaliyeUyumsoft.DespatchViewResponse
                                     ' DesDoc is shared by the PDF and XML cases because both calls
                                     ' return a despatch data list.
                                     Select Case e.Item.Name
@@ -505,17 +505,17 @@ Public Class FrmEGoruntuleyici
                                             '####.html dosyasını data olarak veriyor
                                             dosyatipi = "html"
                                             If Yon = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Giden Then
-                                                DesDoc2 = fIrsaliyeUyumsoft.kullanici.GetOutboxDespatchView(UUID)
-                                                If DesDoc2.Value IsNot Nothing Then
-                                                    data = Encoding.UTF8.GetBytes(DesDoc2.Value.Html)
+                                                DesDocHTML = fIrsaliyeUyumsoft.kullanici.GetOutboxDespatchView(UUID)
+                                                If DesDocHTML.Value IsNot Nothing Then
+                                                    data = Encoding.UTF8.GetBytes(DesDocHTML.Value.Html)
                                                 Else
                                                     Msg.Mesaj("HTML bulunamadı ...", True)
                                                     Exit Sub
                                                 End If
                                             ElseIf Yon = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Gelen Then
-                                                DesDoc2 = fIrsaliyeUyumsoft.kullanici.GetInboxDespatchView(UUID)
-                                                If DesDoc2.Value IsNot Nothing Then
-                                                    data = Encoding.UTF8.GetBytes(DesDoc2.Value.Html)
+                                                DesDocHTML = fIrsaliyeUyumsoft.kullanici.GetInboxDespatchView(UUID)
+                                                If DesDocHTML.Value IsNot Nothing Then
+                                                    data = Encoding.UTF8.GetBytes(DesDocHTML.Value.Html)
                                                 Else
                                                     Msg.Mesaj("HTML bulunamadı ...", True)
                                                     Exit Sub
@@ -546,14 +546,14 @@ Public Class FrmEGoruntuleyici
                                     End Select
                                 Case BelgeType.EFatura
                                     If Yon = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Giden Then
-                                        MDL2 = fFaturaUyumsoft.kullanici.GetOutboxInvoice(UUID)
-                                        saveFileDialog.FileName = MDL2.Value.Invoice.ID.Value.ToString
+                                        MDLFaturaUyumsoft = fFaturaUyumsoft.kullanici.GetOutboxInvoice(UUID)
+                                        saveFileDialog.FileName = MDLFaturaUyumsoft.Value.Invoice.ID.Value.ToString
                                     ElseIf Yon = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Gelen Then
-                                        MDL2 = fFaturaUyumsoft.kullanici.GetInboxInvoice(UUID)
-                                        saveFileDialog.FileName = MDL2.Value.Invoice.ID.Value.ToString
+                                        MDLFaturaUyumsoft = fFaturaUyumsoft.kullanici.GetInboxInvoice(UUID)
+                                        saveFileDialog.FileName = MDLFaturaUyumsoft.Value.Invoice.ID.Value.ToString
                                     End If
                                     Dim FatDoc As ObredexEntegratorUyumsoft.SFaturaUyumsoft.InvoiceDataResponse
-                                    Dim FatDoc2 As ObredexEntegratorUyumsoft.SFaturaUyumsoft.InvoiceViewResponse
+                                    Dim FatDocHTML As ObredexEntegratorUyumsoft.SFaturaUyumsoft.InvoiceViewResponse
                                     Select Case e.Item.Name
                                         Case btnPdfKaydet.Name
                                             '####.pdf dosyasını data olarak veriyor
@@ -579,17 +579,17 @@ Public Class FrmEGoruntuleyici
                                             '####.html dosyasını data olarak veriyor
                                             dosyatipi = "html"
                                             If Yon = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Giden Then
-                                                FatDoc2 = fFaturaUyumsoft.kullanici.GetOutboxInvoiceView(UUID)
-                                                If FatDoc2.Value IsNot Nothing Then
-                                                    data = Encoding.UTF8.GetBytes(FatDoc2.Value.Html)
+                                                FatDocHTML = fFaturaUyumsoft.kullanici.GetOutboxInvoiceView(UUID)
+                                                If FatDocHTML.Value IsNot Nothing Then
+                                                    data = Encoding.UTF8.GetBytes(FatDocHTML.Value.Html)
                                                 Else
                                                     Msg.Mesaj("HTML bulunamadı ...", True)
                                                     Exit Sub
                                                 End If
                                             ElseIf Yon = ObredexEntegratorCommon.Obredex.Ent.Common.Enums.Yon.Gelen Then
-                                                FatDoc2 = fFaturaUyumsoft.kullanici.GetInboxInvoiceView(UUID)
-                                                If FatDoc2.Value IsNot Nothing Then
-                                                    data = Encoding.UTF8.GetBytes(FatDoc2.Value.Html)
+                                                FatDocHTML = fFaturaUyumsoft.kullanici.GetInboxInvoiceView(UUID)
+                                                If FatDocHTML.Value IsNot Nothing Then
+                                                    data = Encoding.UTF8.GetBytes(FatDocHTML.Value.Html)
                                                 Else
                                                     Msg.Mesaj("HTML bulunamadı ...", True)
                                                     Exit Sub
